@@ -1,0 +1,26 @@
+Public Class Ethernet_Options
+
+    Public IP_Address As String = My.Settings.IP_Address
+    Public Port As String = My.Settings.Port
+
+    Private Sub Cancel_Button_Click(sender As System.Object, e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub Apply_Button_Click(sender As System.Object, e As System.EventArgs) Handles Apply_Button.Click
+        ' The caller reads these fields after OK; they change even when defaults aren't saved.
+        Me.IP_Address = IP_Address_Box.Text
+        Me.Port = Port_Box.Text
+
+        If Save_As_Defaults.Checked Then
+            My.Settings.IP_Address = Me.IP_Address
+            ' CInt throws on empty or non-numeric port text, so DialogResult is never set to OK.
+            My.Settings.Port = CInt(Me.Port)
+        End If
+
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+End Class

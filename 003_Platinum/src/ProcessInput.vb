@@ -1,0 +1,6 @@
+''' <summary>
+''' Controls are built in InitializeComponent; edit them through the designer.
+''' </summary>
+Public Class ProcessInput
+
+End Class
