@@ -172,7 +172,7 @@ Public Class ConnSetupForm
       ' A missing DeviceChecker throws inside this Try, so it is caught below and that port simply
       ' counts as not found.
       Try
-        Dim param As New UsbParams With {.EndPointAddress = CInt(portNames(i))}
+        Dim param As New UsbParams With {.DeviceAddress = portNames(i), .EndPointAddress = DeviceAddress}
         DeviceProxy.Init(param, SelectedProtocol)
 
         If DeviceChecker Is Nothing Then
@@ -198,6 +198,8 @@ Public Class ConnSetupForm
   End Function
 
   Private Sub DeviceAddress_ValueChanged(sender As Object, e As EventArgs) Handles NumDeviceAddress.ValueChanged
+    ' InitializeComponent's starting value must not overwrite the saved address before Load reads it.
+    If Not IsHandleCreated Then Return
     ' The designer range is -1 to 257 so the spinner can step one past each end; this wraps it,
     ' e.g. stepping down from 0 gives -1, shown as 255, and stepping up from 255 gives 256, shown
     ' as 0. Setting Value here raises ValueChanged once more with an in-range value.

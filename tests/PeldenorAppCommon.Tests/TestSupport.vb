@@ -93,7 +93,7 @@ End Class
 Public MustInherit Class AppCommonTest
     Implements IDisposable
 
-    Protected Shared ReadOnly Property Settings As Global.Peldenor.App.Common.My.MySettings
+    Friend Shared ReadOnly Property Settings As Global.Peldenor.App.Common.My.MySettings
         Get
             Return Global.Peldenor.App.Common.My.MySettings.Default
         End Get
