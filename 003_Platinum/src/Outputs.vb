@@ -93,6 +93,34 @@ Public Class Outputs
         Return FunctionReturnValue
     End Function
 
+    ''' <summary>
+    ''' Writes the panel back to the registers Refresh_Output_Configuration reads (the hardware
+    ''' type at base+0 is read only). Returns False if the device refuses a write.
+    ''' </summary>
+    Public Function Update_Output_Configuration(ByRef outputCtrl As OutputControl) As Boolean
+        Dim FunctionReturnValue As Boolean = True
+        Dim baseReg As Integer = outputCtrl.Base_Register
+
+        With DeviceProxy.ControllerInstance
+            FunctionReturnValue = FunctionReturnValue And .WriteIntValue(1 + baseReg, CUShort(outputCtrl.Output_Mode))
+            FunctionReturnValue = FunctionReturnValue And .WriteIntValue(2 + baseReg, CUShort(outputCtrl.Output_On_Off_Action))
+            FunctionReturnValue = FunctionReturnValue And .WriteIntValue(3 + baseReg, CUShort(outputCtrl.Output_Setpoint))
+            FunctionReturnValue = FunctionReturnValue And .WriteFloatValue(4 + baseReg, CSng(outputCtrl.Output_Cycle_Time.Value))
+            FunctionReturnValue = FunctionReturnValue And .WriteFloatValue(6 + baseReg, CSng(outputCtrl.Output_Deadband.Value))
+            If outputCtrl.Analog_Range.SelectedIndex >= 0 Then
+                FunctionReturnValue = FunctionReturnValue And .WriteIntValue(8 + baseReg, CUShort(outputCtrl.Analog_Range.SelectedIndex))
+            End If
+            FunctionReturnValue = FunctionReturnValue And .WriteFloatValue(10 + baseReg, CSng(outputCtrl.Reading_1.Value))
+            FunctionReturnValue = FunctionReturnValue And .WriteFloatValue(12 + baseReg, CSng(outputCtrl.Output_1.Value))
+            FunctionReturnValue = FunctionReturnValue And .WriteFloatValue(14 + baseReg, CSng(outputCtrl.Reading_2.Value))
+            FunctionReturnValue = FunctionReturnValue And .WriteFloatValue(16 + baseReg, CSng(outputCtrl.Output_2.Value))
+        End With
+
+        Output_Error_Check(outputCtrl)
+        If FunctionReturnValue Then outputCtrl.Update_Button.Visible = False
+        Return FunctionReturnValue
+    End Function
+
     Private Sub Outputs_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim refreshOutputs As Action = Sub()
                                            Refresh_Configuration()

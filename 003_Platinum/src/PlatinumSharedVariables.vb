@@ -48,6 +48,16 @@ Public Module PlatinumSharedVariables
 	''' </summary>
 	Public Output_Type_Mask As Integer = &HFFF
 	Public Output_Number_Shift As Integer = 12
+
+	'Output hardware types, one bit each in the low bits of the output's type register
+	Public Const OUTPUT_TYPE_NONE As Integer = 0
+	Public Const OUTPUT_TYPE_DIGI_SPST_RELAY As Integer = 1
+	Public Const OUTPUT_TYPE_DIGI_SSR As Integer = 2
+	Public Const OUTPUT_TYPE_DIGI_SPDT_RELAY As Integer = 4
+	Public Const OUTPUT_TYPE_DIGI_DCPULSE As Integer = 8
+	Public Const OUTPUT_TYPE_ANALOG As Integer = 16
+	Public Const OUTPUT_TYPE_ANALOG_ISOB As Integer = 32
+	Public Const OUTPUT_TYPE_DIGI_DCPULSE_ISOB As Integer = 64
 #End Region
 
 End Module
