@@ -182,6 +182,13 @@ Namespace My
                 Me("StopBits") = value
             End Set
         End Property
+        ' Mono writes a setting still at its default as an empty value; assigning each one first
+        ' makes it write the value itself.
+        Private Sub MySettings_SettingsSaving(sender As Object, e As Global.System.ComponentModel.CancelEventArgs) Handles MyBase.SettingsSaving
+            For Each setting As Global.System.Configuration.SettingsProperty In Me.Properties
+                Me(setting.Name) = Me(setting.Name)
+            Next
+        End Sub
     End Class
 End Namespace
 

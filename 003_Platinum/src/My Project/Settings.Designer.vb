@@ -30,11 +30,6 @@ Namespace My
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
     Private Shared Sub AutoSaveSettings(sender As Global.System.Object, e As Global.System.EventArgs)
         If My.Application.SaveMySettingsOnExit Then
-            ' Mono writes a setting still at its default as an empty value; assigning each one
-            ' first makes it write the value itself.
-            For Each setting As Global.System.Configuration.SettingsProperty In My.Settings.Properties
-                My.Settings(setting.Name) = My.Settings(setting.Name)
-            Next
             My.Settings.Save()
         End If
     End Sub
@@ -249,6 +244,13 @@ Namespace My
                 Me("USB_Channel") = value
             End Set
         End Property
+        ' Mono writes a setting still at its default as an empty value; assigning each one first
+        ' makes it write the value itself.
+        Private Sub MySettings_SettingsSaving(sender As Object, e As Global.System.ComponentModel.CancelEventArgs) Handles MyBase.SettingsSaving
+            For Each setting As Global.System.Configuration.SettingsProperty In Me.Properties
+                Me(setting.Name) = Me(setting.Name)
+            Next
+        End Sub
     End Class
 End Namespace
 

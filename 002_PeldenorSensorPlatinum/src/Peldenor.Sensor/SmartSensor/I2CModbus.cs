@@ -78,7 +78,7 @@ namespace Peldenor.Sensor.SmartSensor
                 return I2C_ERRORS.INV_LEN;
 
             // The data goes in before the command, so it is in place when the request is issued
-            if (Proxy.Write(DATA_REGISTER, Convert.ToUInt32(value) & Mask(count), 0) != 0)
+            if (Proxy == null || Proxy.Write(DATA_REGISTER, Convert.ToUInt32(value) & Mask(count), 0) != 0)
                 return I2C_ERRORS.MODBUS_ERR;
 
             return Transfer(Command(channel, address, register + offset, count) | WRITE_REQUEST);
@@ -89,7 +89,8 @@ namespace Peldenor.Sensor.SmartSensor
         /// </summary>
         private I2C_ERRORS Transfer(uint command)
         {
-            if (Proxy.Write(COMMAND_REGISTER, command, 0) != 0)
+            // Offline there is no proxy, so no bridge to reach
+            if (Proxy == null || Proxy.Write(COMMAND_REGISTER, command, 0) != 0)
                 return I2C_ERRORS.MODBUS_ERR;
 
             var watch = Stopwatch.StartNew();
