@@ -42,12 +42,12 @@ Module FileIO
     Public Save_Profiles_Option As Boolean = True
     Public Save_All_Segments_Option As Boolean = False
     Public Save_Start_Profile As Integer = 1
-    Public Save_End_Profile As Integer = PROFILE_MAX - 2
+    Public Save_End_Profile As Integer = PROFILE_MAX - 1
 
     Public ProjectName As String = ""
     Public ProjectAuthor As String = ""
     Public ProjectRevision As String = ""
-    Public ProjectDate As String = "'"
+    Public ProjectDate As String = ""
 
     Private Configuration_Start As Integer
     Private Tuning_Start As Integer
