@@ -73,6 +73,7 @@ Partial Class Form1
         Me.Process_Value_Display = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Setpoint_Display = New System.Windows.Forms.Label()
+        Me.Run_Mode_Display = New System.Windows.Forms.Label()
         Me.Auto_Refresh_Enable = New System.Windows.Forms.CheckBox()
         Me.Refresh_Timer = New System.Windows.Forms.Timer(Me.components)
         Me.MenuStrip1.SuspendLayout()
@@ -317,6 +318,7 @@ Partial Class Form1
         '
         'Process_Box
         '
+        Me.Process_Box.Controls.Add(Me.Run_Mode_Display)
         Me.Process_Box.Controls.Add(Me.Auto_Refresh_Enable)
         Me.Process_Box.Controls.Add(Me.Setpoint_Display)
         Me.Process_Box.Controls.Add(Me.Label2)
@@ -376,6 +378,14 @@ Partial Class Form1
         Me.Auto_Refresh_Enable.TabIndex = 4
         Me.Auto_Refresh_Enable.Text = "Auto Refresh"
         Me.Auto_Refresh_Enable.UseVisualStyleBackColor = True
+        '
+        'Run_Mode_Display
+        '
+        Me.Run_Mode_Display.Location = New System.Drawing.Point(120, 108)
+        Me.Run_Mode_Display.Name = "Run_Mode_Display"
+        Me.Run_Mode_Display.Size = New System.Drawing.Size(200, 17)
+        Me.Run_Mode_Display.TabIndex = 5
+        Me.Run_Mode_Display.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Refresh_Timer
         '
@@ -452,6 +462,7 @@ Partial Class Form1
     Friend WithEvents Process_Value_Display As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Setpoint_Display As System.Windows.Forms.Label
+    Friend WithEvents Run_Mode_Display As System.Windows.Forms.Label
     Friend WithEvents Auto_Refresh_Enable As System.Windows.Forms.CheckBox
     Friend WithEvents Refresh_Timer As System.Windows.Forms.Timer
 

@@ -82,6 +82,7 @@ Public Class Form1
             App_Version = Peldenor.App.Common.DeviceProxy.ControllerInstance.ReadLongValue(REG_APP_VERSION, 0)
             Device_ID_Display.Text = "ID " & Device_ID.ToString("X8")
             Version_Display.Text = "Version " & Peldenor.Sensor.ConvertUtil.VersionToString(App_Version)
+            Set_Lock_State(System_Password.Lock_Status())
             DeviceDisconnected = False
         Catch ex As Exception
             DeviceDisconnected = True
@@ -134,6 +135,7 @@ Public Class Form1
         Try
             Process_Value_Display.Text = Peldenor.App.Common.DeviceProxy.ControllerInstance.ReadFloatValue(REG_PROCESS_VALUE, 0).ToString("f2")
             Setpoint_Display.Text = Peldenor.App.Common.DeviceProxy.ControllerInstance.ReadFloatValue(REG_CONTROL_SETPOINT, 0).ToString("f2")
+            Run_Mode_Display.Text = "Run mode " & CType(Peldenor.App.Common.DeviceProxy.ControllerInstance.ReadIntValue(REG_RUN_MODE, 0), RunMode).ToString()
             DeviceDisconnected = False
         Catch ex As Exception
             Process_Value_Display.Text = "----"
