@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class PIDControl
-    Inherits System.Windows.Forms.UserControl
+    Inherits ScaledUserControl
 
     'PIDControl overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
