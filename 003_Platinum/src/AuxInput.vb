@@ -59,6 +59,8 @@ Public Class AuxInput
             ' selection, it starts the chain CheckedChanged, view spinner, Select_Auxilliary_Type,
             ' Scale_*_ValueChanged. That chain loads the boxes and shows Update_Button.
             Encode_Auxilliary_Type(CType(DeviceProxy.ControllerInstance.ReadIntValue(976, 0), Auxiliary_Types))
+            ' Without a change (4-20 mA on opening, or a refresh) no event loads the boxes, so load them here.
+            Select_Auxilliary_Type(CInt(Auxiliary_View_Select.Value))
 
         Catch ex As Exception
         End Try

@@ -64,7 +64,6 @@ Partial Class ProcessLinearizationForm
         'rbtnManual
         '
         Me.rbtnManual.AutoSize = True
-        Me.rbtnManual.Checked = True
         Me.rbtnManual.Location = New System.Drawing.Point(180, 16)
         Me.rbtnManual.Name = "rbtnManual"
         Me.rbtnManual.Size = New System.Drawing.Size(60, 17)
