@@ -168,11 +168,11 @@ Public Class Features
         Update_Button.Visible = True
     End Sub
 
-    Private Sub Ethernet_Enabled_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Ethernet_Enabled_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Ethernet_Enabled.CheckedChanged
         Update_Button.Visible = True
     End Sub
 
-    Private Sub Serial_Enabled_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Serial_Enabled_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Serial_Enabled.CheckedChanged
         Update_Button.Visible = True
     End Sub
 
