@@ -56,9 +56,9 @@ Public Class I2CForm
                 ii += 1
             Loop While ((ii = 3) Or (responseReg And (I2CModbus.DONE_FLAG Or I2CModbus.ERROR_FLAG))) = 0
 
-            ' The error flag is checked first, so ERROR is shown even when the done flag is also
-            ' set.
-            If (responseReg And I2CModbus.ERROR_FLAG) <> 0 Then
+            ' ERROR is shown unless the done flag alone is set: on the error flag, and when three
+            ' polls pass with neither flag, as when no module answers.
+            If (responseReg And (I2CModbus.ERROR_FLAG Or I2CModbus.DONE_FLAG)) <> I2CModbus.DONE_FLAG Then
                 Response_Status_Label.Text = "ERROR"
                 Read_Data_Display.Text = " ???"
             Else
@@ -164,7 +164,7 @@ Public Class I2CForm
             jj += 1
         Loop While ((jj = 3) Or (returnWord And (I2CModbus.DONE_FLAG Or I2CModbus.ERROR_FLAG))) = 0
 
-        If (returnWord And I2CModbus.ERROR_FLAG) <> 0 Then
+        If (returnWord And (I2CModbus.ERROR_FLAG Or I2CModbus.DONE_FLAG)) <> I2CModbus.DONE_FLAG Then
             Response_Status_Label.Text = "ERROR"
             Read_Data_Display.Text = " ???"
         Else
