@@ -449,7 +449,9 @@ Public Class HexFile_Loader
             Program_Enable_Button.Enabled = True
         End If
         ' The form has no control box, so Exit is the only way out. It hides the form and does not
-        ' close it, so fields and the device state carried in Program_Mode survive reuse.
+        ' close it, so fields and the device state carried in Program_Mode survive reuse. The
+        ' DialogResult ends ShowDialog, which under Mono a hidden form alone does not.
+        Me.DialogResult = DialogResult.Cancel
         Me.Visible = False
 
     End Sub
