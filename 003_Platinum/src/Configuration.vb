@@ -717,6 +717,7 @@ Public Class Configuration
             Else
 
                 '// Write Configuration
+                Device_Config = _deviceConf.Value
                 err_code = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.DEVICE_CONFIG, Device_Config)
                 If Not err_code Then
                     Program_Label.Text = "WRITE PROTECTED"

@@ -8,18 +8,21 @@ Imports Peldenor.Sensor.Platinum
 Public Class ConfigurationSet
     Dim _value As UInt32
     ''' <summary>
-    ''' Write-only: each set overwrites every decoded property. Setting a property by itself later
-    ''' does not change _value. For example, &amp;H00101234 gives DisplayType1 4, DisplayType2 3,
-    ''' PowerSupply 2, Package 1, Model 0 and Is4DigitDisplay True.
+    ''' Each set overwrites every decoded property. For example, &amp;H00101234 gives DisplayType1
+    ''' 4, DisplayType2 3, PowerSupply 2, Package 1, Model 0 and Is4DigitDisplay True. Get packs
+    ''' the edited fields back into the bits they were decoded from; the other bits stay as set.
     ''' </summary>
-    Public WriteOnly Property Value() As UInt32
+    Public Property Value() As UInt32
+        Get
+            Return (_value And &HFFF88000UI) Or CUInt(DisplayType1) Or (CUInt(DisplayType2) << 4) Or (CUInt(PowerSupply) << 8) Or (CUInt(Brand) << 10) Or (CUInt(Package) << 12) Or (CUInt(Model) << 16)
+        End Get
         Set(ByVal val As UInt32)
             _value = val
             ' CType does not check the enum, so a field with no matching member keeps its raw
             ' number.
             DisplayType1 = CType(val And &HFUI, MB_DISPLAY_TYPE)
             DisplayType2 = CType((val >> 4) And &HFUI, MB_DISPLAY_TYPE)
-            PowerSupply = CType((val >> 8) And &HFUI, MB_POWER_SUPPLY)
+            PowerSupply = CType((val >> 8) And &H3UI, MB_POWER_SUPPLY)
             Brand = CType((val >> 10) And &H3UI, MB_BRAND)
             Package = CType((val >> 12) And &H7UI, MB_Package)
             ' Bits 15, 19 and 23 to 31 are not decoded.
