@@ -16,11 +16,13 @@ Public Class OutputsUtil
     Private Shared OutputsDic As New Dictionary(Of Integer, Integer)() 'To hold current outputs configuration
     ' Key:OutputNumber
     ' Value: OutputType
-    Public Shared IsolagedOutputsOptions, SmartOutputsOptions, BaseOutputsOptions As New SortedDictionary(Of String, String)
+    Public Shared SmartOutputsOptions, BaseOutputsOptions As New SortedDictionary(Of String, String)
+    Public Shared IsolagedOutputsOptions As New Dictionary(Of String, String)
 
     ''' <summary>
     ''' Each option key starts with its code in parentheses, so the sorted lists come out in code
-    ''' order.
+    ''' order. The isolated list keeps the order it is filled in, which the isolated-output tables
+    ''' in Configuration and Output_Config index.
     ''' </summary>
     Shared Sub New()
 
