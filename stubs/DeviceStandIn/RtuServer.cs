@@ -30,7 +30,8 @@ namespace DeviceStandIn
         /// <summary>When true, frames are read but never answered.</summary>
         public bool Silent { get { return silent; } set { silent = value; } }
 
-        /// <summary>Gap after which buffered bytes count as a frame when its length is not known.</summary>
+        /// <summary>Gap after which buffered bytes count as a frame when its length is not known,
+        /// or, when they make no frame, are dropped byte by byte until one starts.</summary>
         public int InterByteTimeoutMs { get; set; } = 50;
 
         public bool IsRunning => running;
@@ -94,19 +95,18 @@ namespace DeviceStandIn
                 while (n > 0)
                 {
                     int need = ExpectedLength(buf, n);
-                    if (need > 0 && n >= need)
+                    bool quiet = sinceLastByte.ElapsedMilliseconds >= InterByteTimeoutMs;
+                    if (need < 0 && quiet && GoodCrc(buf, n)) need = n;     // other function: silence ends the frame
+                    if (need > 0 && n >= need && GoodCrc(buf, need))
                     {
                         HandleFrame(buf, need);
                         Array.Copy(buf, need, buf, 0, n - need);
                         n -= need;
                         continue;
                     }
-                    if (sinceLastByte.ElapsedMilliseconds >= InterByteTimeoutMs)
-                    {
-                        HandleFrame(buf, n);                        // fallback: silence ends the frame
-                        n = 0;
-                    }
-                    break;
+                    if (!quiet && !(need > 0 && n >= need)) break;          // wait for the rest
+                    Array.Copy(buf, 1, buf, 0, n - 1);                      // no frame at the front: resynchronise
+                    n--;
                 }
             }
         }
@@ -127,11 +127,15 @@ namespace DeviceStandIn
             }
         }
 
+        private static bool GoodCrc(byte[] frame, int len)
+        {
+            if (len < 4) return false;
+            ushort crc = Crc16(frame, 0, len - 2);
+            return frame[len - 2] == (byte)crc && frame[len - 1] == (byte)(crc >> 8);
+        }
+
         private void HandleFrame(byte[] frame, int len)
         {
-            if (len < 4) return;
-            ushort crc = Crc16(frame, 0, len - 2);
-            if (frame[len - 2] != (byte)crc || frame[len - 1] != (byte)(crc >> 8)) return;   // bad CRC: dropped
             byte unit = frame[0];
             if (silent || (unit != Slave.UnitId && unit != 0)) return;
             var resp = Slave.Process(frame, 1, len - 3);
@@ -139,7 +143,7 @@ namespace DeviceStandIn
             var outFrame = new byte[resp.Length + 3];
             outFrame[0] = unit;
             Array.Copy(resp, 0, outFrame, 1, resp.Length);
-            crc = Crc16(outFrame, 0, resp.Length + 1);
+            ushort crc = Crc16(outFrame, 0, resp.Length + 1);
             outFrame[resp.Length + 1] = (byte)crc;
             outFrame[resp.Length + 2] = (byte)(crc >> 8);
             try { port.Write(outFrame, 0, outFrame.Length); }

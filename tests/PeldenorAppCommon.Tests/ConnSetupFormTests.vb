@@ -69,6 +69,22 @@ Public Class ConnSetupFormTests
     End Sub
 
     <Fact>
+    Public Sub UsbWithForceModbusRtuTickedAsTheDialogOpens_ConnectsAndReadsTheDevice()
+        Using device As New SerialStandIn("/dev/ttyUSB9"), modal As New ModalDriver()
+            device.Server.Bank.Set(512, 4321US)
+            Dim form = Open()
+            form.cbConnectionType.SelectedItem = ConnectionType.USB
+            form.AvailablePorts.SelectedItem = device.PortName
+            Assert.True(form.chbForceModbusRTU.Checked AndAlso form.chbForceModbusRTU.Enabled)
+            form.btnConnect.PerformClick()
+
+            Assert.Empty(modal.Messages)
+            Assert.Equal(DialogResult.OK, form.DialogResult)
+            Assert.Equal(4321US, DeviceProxy.ControllerInstance.ReadIntValue(512))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WrongAddress_EndsInTheDialogsMessage_AndClosesTheLink()
         Using device As New SerialStandIn("/dev/ttyUSB9"), modal As New ModalDriver()
             Dim form = Open()
