@@ -175,6 +175,9 @@ Public Class Form1
         Peldenor.App.Common.DeviceProxy.Close()
         Peldenor.App.Common.DeviceProxy.OfflineMode = False
         Connect_Device()
+        If Log_Form IsNot Nothing AndAlso Not Log_Form.IsDisposed Then
+            Log_Form.AttachToProxy(Peldenor.App.Common.DeviceProxy.ProxyInstance)
+        End If
     End Sub
 
     Private Sub Communication_Log_Menu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Communication_Log_Menu.Click
@@ -190,7 +193,7 @@ Public Class Form1
     End Sub
 
     Private Sub Ethernet_Options_Menu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ethernet_Options_Menu.Click
-        Dim Options As New Ethernet_Options
+        Dim Options As New Peldenor.App.Common.Ethernet_Options
         Options.ShowDialog(Me)
     End Sub
 

@@ -145,7 +145,7 @@ Public Class LiveValuesTests
     End Sub
 
     <Fact>
-    Public Sub OutputTest_StopsAutoRefreshAndWrites_LogFromForm1SavesIt()
+    Public Sub OutputTest_StopsAutoRefreshAndWrites_LogFromForm1SavesIt_AndFollowsReconnect()
         ShowOnline()
         main.Communication_Log_Menu.PerformClick()
         Dim log = Application.OpenForms.OfType(Of CommunicationLogForm)().Single()
@@ -162,6 +162,26 @@ Public Class LiveValuesTests
             Assert.Contains(File.ReadAllLines(modal.FileName), Function(line) line.Contains("01 10 10 26 00 02 04 00 00 00 01"))
             File.Delete(modal.FileName)
         End Using
+
+        ' File > Reconnect to the device over TCP: the open log counts the new link's transactions
+        Using hand As New ModalHand(DialogResult.None)
+            hand.On("ConnSetupForm", Sub(form)
+                                          Dim find = Function(name As String) form.Controls.Find(name, True).Single()
+                                          CType(find("cbConnectionType"), ComboBox).SelectedItem = Peldenor.Sensor.ConnectionType.TCPIP
+                                          CType(find("cbProtocol"), ComboBox).SelectedItem = Peldenor.Sensor.ProtocolType.ModbusTCP
+                                          find("IP_Address_Box").Text = "127.0.0.1"
+                                          find("Port_Box").Text = CStr(device.Port)
+                                          CType(find("btnConnect"), Button).PerformClick()
+                                      End Sub)
+            main.Reconnect_Menu.PerformClick()
+        End Using
+        Dim count = Function()
+                        log.RefreshTransactionWindowText()
+                        Return CInt(log.Controls.Find("TransCountDisplay", True).Single().Text)
+                    End Function
+        Dim before = count()
+        main.Auto_Refresh_Enable.Checked = True
+        WaitFor(Function() count() > before)
     End Sub
 
     Private Sub SetFloat(register As Integer, value As Single)
