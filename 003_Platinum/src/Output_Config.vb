@@ -30,6 +30,10 @@ Public Class Output_Config
         Exp_Program_Button.Visible = True
     End Sub
 
+    Private Sub cbIsolatedOutputs_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbIsolatedOutputs.SelectedIndexChanged
+        btnProgramSecondaryOutput.Visible = True
+    End Sub
+
     Private Sub Exp_Program_Button_Click(sender As System.Object, e As System.EventArgs) Handles Exp_Program_Button.Click
         Dim NewHWSetting As UInt32
 
@@ -118,6 +122,7 @@ Public Class Output_Config
         ' are hidden again here, after the options are set.
         Me.Base_Program_Button.Visible = False
         Me.Exp_Program_Button.Visible = False
+        Me.btnProgramSecondaryOutput.Visible = False
 
         Me.Program_Label.Visible = False
 

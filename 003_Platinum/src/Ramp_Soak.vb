@@ -53,8 +53,8 @@ Public Class Ramp_Soak
         EndAction.SelectedIndex = CInt(DeviceProxy.ControllerInstance.ReadIntValue(613, 0))
         Dim LinkToValue As UInteger = DeviceProxy.ControllerInstance.ReadIntValue(614, 0)
         LinkSegment.SetValue(LinkToValue.ToString)                   '!!! NUD
-        Display_Link_To_Label(CInt(LinkToValue), CInt(StartProfile_Value), CInt(CurrentProfile_Value))
         CurrentProfile_Value = DeviceProxy.ControllerInstance.ReadIntValue(610, 0)
+        Display_Link_To_Label(CInt(LinkToValue), CInt(StartProfile_Value), CInt(CurrentProfile_Value))
         ProfileSelect.SetValue(CurrentProfile_Value.ToString)         '!!! NUD
         '-------------------------------------------------------------------
         '  Insert a little delay to all the device to update the Segment
@@ -206,6 +206,9 @@ Public Class Ramp_Soak
     '--------------------------------------------------------------------------------------------
     Private Sub Update_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Update_Button.Click
         Call Update_Configuration()
+    End Sub
+    Private Sub Refresh_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Refresh_Button.Click
+        Call Refresh_Configuration()
     End Sub
     Private Sub Ramp_Soak_Control_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ramp_Soak_Control.SelectedIndexChanged
         Update_Button.Visible = True

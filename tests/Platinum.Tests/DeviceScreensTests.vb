@@ -150,6 +150,16 @@ Public Class DeviceScreensTests
         Assert.Equal(17UI, device.ReadLongValue(4128))
         ' The screen shows what the outputs report, which only the device changes
         Assert.Equal("12-", CStr(o.BaseBoard_Select.SelectedValue))
+
+        ' An isolated option shows its Program button, which writes its modules in turn, each checked by its result register
+        Assert.False(o.btnProgramSecondaryOutput.Visible)
+        device.WriteIntValue(1120, 64)
+        device.WriteIntValue(1184, 32)
+        o.cbIsolatedOutputs.SelectedValue = "706"
+        Assert.True(o.btnProgramSecondaryOutput.Visible)
+        o.btnProgramSecondaryOutput.PerformClick()
+        Assert.Equal(22UI, device.ReadLongValue(4128))
+        Assert.False(o.btnProgramSecondaryOutput.Visible)
     End Sub
 
     <Fact>
@@ -217,7 +227,7 @@ Public Class DeviceScreensTests
     End Sub
 
     <Fact>
-    Public Sub Comms_WritesPortAndSerialSettings_AndEthernetOptionsSavesTheAddress()
+    Public Sub Comms_WritesPortAndSerialSettings_AndEthernetOptionsSetWhatTheConnectionDialogOffers()
         Dim main = StartMain()
         main.Comms_Menu.PerformClick()
         Dim c = Global.Platinum.My.MyProject.Forms.Comms
@@ -237,22 +247,27 @@ Public Class DeviceScreensTests
         main.Comms_Menu.PerformClick()
         c = Global.Platinum.My.MyProject.Forms.Comms
         Assert.Equal({"9", "True", "19200", "EVEN"}, {CStr(c.SER_CommControl.Device_Address), CStr(c.SER_CommControl.Modbus_Ascii.Checked), c.Baud_Rate_Select.Text, c.Parity_Select.Text})
+        ' The panel holds its Refresh button
+        Dim panel = c.SER_CommControl
+        Assert.True(panel.Channel_Box.Left + panel.Refresh_Button.Right <= panel.Width AndAlso panel.Channel_Box.Top + panel.Refresh_Button.Bottom <= panel.Height)
 
-        Dim settings = Global.Platinum.My.MySettings.Default
-        Dim saved = {settings.IP_Address, settings.Port}
+        ' What File > Ethernet Options saves as defaults, File > Reconnect's connection dialog offers
+        Dim offered As New List(Of String)
         Using hand As New ModalHand(DialogResult.None)
             hand.On("Ethernet_Options", Sub(form)
-                                             Dim e = DirectCast(form, Platinum.Ethernet_Options)
-                                             e.IP_Address_Box.Text = "10.0.0.5"
-                                             e.Port_Box.Text = "503"
-                                             e.Save_As_Defaults.Checked = True
-                                             e.Apply_Button.PerformClick()
+                                             form.Controls.Find("IP_Address_Box", True)(0).Text = "10.0.0.5"
+                                             form.Controls.Find("Port_Box", True)(0).Text = "503"
+                                             CType(form.Controls.Find("Save_As_Defaults", True)(0), CheckBox).Checked = True
+                                             CType(form.Controls.Find("Apply_Button", True)(0), Button).PerformClick()
                                          End Sub)
             main.Ethernet_Options_Menu.PerformClick()
+            hand.On("ConnSetupForm", Sub(form)
+                                          offered.AddRange({form.Controls.Find("IP_Address_Box", True)(0).Text, form.Controls.Find("Port_Box", True)(0).Text})
+                                          form.Close()
+                                      End Sub)
+            main.Reconnect_Menu.PerformClick()
         End Using
-        Assert.Equal({"10.0.0.5", "503"}, {settings.IP_Address, settings.Port})
-        settings.IP_Address = saved(0)
-        settings.Port = saved(1)
+        Assert.Equal({"10.0.0.5", "503"}, offered)
     End Sub
 
     <Fact>

@@ -213,9 +213,15 @@ Public Class SetupScreensTests
         Assert.Equal(1US, Dev.ReadIntValue(576))
         Assert.Equal(8US, Dev.ReadIntValue(610))
 
+        Dev.WriteIntValue(613, 2US)          ' end action LINK, to itself
+        Dev.WriteIntValue(614, 100US)
         screen = Reopen(screen, Main.Ramp_Soak_Menu)
         Assert.Equal("D.IN ENABLED", screen.Ramp_Soak_Control.Text)
         Assert.Equal("00:05:30", screen.Segment_1.Ramp_Time_Display.Text)
+        Assert.Equal("Link to Self (8)", screen.LinkToLabel.Text)
+        Dev.WriteIntValue(614, 3US)
+        Click(screen.Refresh_Button)
+        Assert.Equal("Link to Profile 3", screen.LinkToLabel.Text)
     End Sub
 
     <Fact>
