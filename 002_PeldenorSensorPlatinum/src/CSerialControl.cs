@@ -14,7 +14,7 @@ namespace Peldenor.Sensor.Platinum
         private UInt16 _serial_data_flow;
         private UInt16 _serial_echo_mode;
         private UInt16 _serial_continuous_data_pe;
-        private float _serial_data_format_status;
+        private UInt16 _serial_data_format_status;
         private UInt16 _serial_data_format_readin;
         private UInt16 _serial_data_format_peak;
         private UInt16 _serial_data_format_valley;
@@ -54,7 +54,7 @@ namespace Peldenor.Sensor.Platinum
             set { this._serial_continuous_data_pe = value; }
         }
 
-        public float SERIAL_DATA_FORMAT_STATUS{
+        public UInt16 SERIAL_DATA_FORMAT_STATUS{
             get { return this._serial_data_format_status; }
             set { this._serial_data_format_status = value; }
         }

@@ -974,7 +974,7 @@ namespace Peldenor.Sensor.Platinum
                 SERIAL_DATA_FLOW = ReadIntValue(0x0642, 0), //0x0642 SERIAL_DATA_FLOW Unsigned Short Word 2 See Table R/W
                 SERIAL_ECHO_MODE = ReadIntValue(0x0643, 0), //0x0643 SERIAL_ECHO_MODE Unsigned Short Word 2 None R/W
                 SERIAL_CONTINUOUS_DATA_PE = ReadIntValue(0x0644, 0), //0x0644 SERIAL_CONTINUOUS_DATA_PE Unsigned Short Word 2 Seconds R/W
-                SERIAL_DATA_FORMAT_STATUS = ReadFloatValue(0x0646, 0), //0x0646 SERIAL_DATA_FORMAT_STATUS Unsigned Short Word 2 None R/W
+                SERIAL_DATA_FORMAT_STATUS = ReadIntValue(0x0646, 0), //0x0646 SERIAL_DATA_FORMAT_STATUS Unsigned Short Word 2 None R/W
                 SERIAL_DATA_FORMAT_READIN = ReadIntValue(0x0647, 0), //0x0647 SERIAL_DATA_FORMAT_READIN Unsigned Short Word 2 Number R/W
                 SERIAL_DATA_FORMAT_PEAK = ReadIntValue(0x0648, 0), //0x0648 SERIAL_DATA_FORMAT_PEAK Unsigned Short Word 2 Number R/W
                 SERIAL_DATA_FORMAT_VALLEY = ReadIntValue(0x0649, 0), //0x0649 SERIAL_DATA_FORMAT_VALLEY Unsigned Short Word 2 Number R/W
@@ -1579,7 +1579,7 @@ namespace Peldenor.Sensor.Platinum
             if (!WriteIntValue(0x0642, val.SERIAL_DATA_FLOW)) return false;//0x0642 SERIAL_DATA_FLOW Unsigned Short Word 2 See Table R/W
             if (!WriteIntValue(0x0643, val.SERIAL_ECHO_MODE)) return false;//0x0643 SERIAL_ECHO_MODE Unsigned Short Word 2 None R/W
             if (!WriteIntValue(0x0644, val.SERIAL_CONTINUOUS_DATA_PE)) return false;//0x0644 SERIAL_CONTINUOUS_DATA_PE Unsigned Short Word 2 Seconds R/W
-            if (!WriteFloatValue(0x0646, val.SERIAL_DATA_FORMAT_STATUS)) return false;//0x0646 SERIAL_DATA_FORMAT_STATUS Unsigned Short Word 2 None R/W
+            if (!WriteIntValue(0x0646, val.SERIAL_DATA_FORMAT_STATUS)) return false;//0x0646 SERIAL_DATA_FORMAT_STATUS Unsigned Short Word 2 None R/W
             if (!WriteIntValue(0x0647, val.SERIAL_DATA_FORMAT_READIN)) return false;//0x0647 SERIAL_DATA_FORMAT_READIN Unsigned Short Word 2 Number R/W
             if (!WriteIntValue(0x0648, val.SERIAL_DATA_FORMAT_PEAK)) return false;//0x0648 SERIAL_DATA_FORMAT_PEAK Unsigned Short Word 2 Number R/W
             if (!WriteIntValue(0x0649, val.SERIAL_DATA_FORMAT_VALLEY)) return false;//0x0649 SERIAL_DATA_FORMAT_VALLEY Unsigned Short Word 2 Number R/W
