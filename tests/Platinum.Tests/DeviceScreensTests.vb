@@ -304,7 +304,7 @@ Public Class DeviceScreensTests
         main.Enable_Extensions(True)
         main.Configuration_Menu.PerformClick()
         Dim c = Global.Platinum.My.MyProject.Forms.Configuration
-        Dim hex = Path.Combine(Path.GetTempPath(), "i8-" & Guid.NewGuid().ToString("N") & ".hex")
+        Dim hex = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".hex")
         File.WriteAllLines(hex, {":01010000AA54", ":00000001FF"})
         Dim seen As New List(Of String)
         Using files As New ModalDriver With {.FileName = hex}, hand As New ModalHand(DialogResult.None)
