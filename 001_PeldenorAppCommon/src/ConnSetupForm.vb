@@ -73,7 +73,7 @@ Public Class ConnSetupForm
     DeviceAddress = -1
   End Sub
 
-  Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+  Private Sub ConnSetupForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     chbAutoUsb.Checked = My.Settings.AutoUsb
     BaudRate_Select.Items.AddRange(New Object() {1200, 2400, 4800, 9600, 19200, 57600, 115200})
     BaudRate_Select.SelectedItem = My.Settings.BaudRate

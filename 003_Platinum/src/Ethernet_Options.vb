@@ -26,7 +26,7 @@ Public Class Ethernet_Options
 	End Sub
 
 
-	Private Sub SerialOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub Ethernet_Options_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		IP_Address_Box.Text = IP_Address
 		If My.Settings.TCPIP_Format Then
 			Port_Box.Text = "502"

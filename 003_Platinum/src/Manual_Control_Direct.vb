@@ -81,7 +81,7 @@ Public Class Manual_Control_Direct
         End Select
     End Sub
 
-    Private Sub Manual_Control_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Manual_Control_Direct_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Input_Range.SelectedIndex = 0
         Disable_Select.Checked = True
         cbOutputSelect.Items.Clear()
@@ -146,7 +146,7 @@ Public Class Manual_Control_Direct
     ''' <summary>
     ''' Closing always returns the controller to Disable, whatever mode was active.
     ''' </summary>
-    Private Sub Manual_Control_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Manual_Control_Direct_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Form1.Set_Run_Mode(Form1.RunMode.Disable)
     End Sub
 

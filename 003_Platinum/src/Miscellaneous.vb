@@ -145,12 +145,12 @@ Public Class Miscellaneous
     End Sub
 
     'Excitation Methods
-    Private Sub Serial_Parameters_Refresh_Click(ByVal sender As System.Object, _
+    Private Sub Excitation_Refresh_Button_Click(ByVal sender As System.Object, _
                                                 ByVal e As System.EventArgs) Handles Excitation_Refresh_Button.Click
         Excitation_Refresh()
     End Sub
 
-    Private Sub Serial_Parameters_Update_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Excitation_Update_Button.Click
+    Private Sub Excitation_Update_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Excitation_Update_Button.Click
         Excitation_Update()
     End Sub
 

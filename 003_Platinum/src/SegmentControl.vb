@@ -179,7 +179,7 @@ Public Class SegmentControl
     ''' <summary>
     ''' Text is parsed only when the box loses focus. It is then rewritten in HH:MM:SS form.
     ''' </summary>
-    Private Sub Ramp_Time_Display_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ramp_Time_Display.LostFocus
+    Private Sub Ramp_Time_Display_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ramp_Time_Display.LostFocus
         If (IgnoreChange = False) Then
             Parse_Ramp_Time()
             Display_Ramp_Time()
@@ -216,19 +216,19 @@ Public Class SegmentControl
     End Sub
 
 
-    Private Sub Soak_Time_Display_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Soak_Time_Display.LostFocus
+    Private Sub Soak_Time_Display_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Soak_Time_Display.LostFocus
         If (IgnoreChange = False) Then
             Parse_Soak_Time()
             Display_Soak_Time()
         End If
     End Sub
 
-    Private Sub Ramp_Time_Display_TextChanged_1(sender As System.Object, e As System.EventArgs) Handles Ramp_Time_Display.TextChanged
+    Private Sub Ramp_Time_Display_TextChanged(sender As System.Object, e As System.EventArgs) Handles Ramp_Time_Display.TextChanged
         Update_Button.Visible = True
 
     End Sub
 
-    Private Sub Soak_Time_Display_TextChanged_1(sender As System.Object, e As System.EventArgs) Handles Soak_Time_Display.TextChanged
+    Private Sub Soak_Time_Display_TextChanged(sender As System.Object, e As System.EventArgs) Handles Soak_Time_Display.TextChanged
         Update_Button.Visible = True
 
     End Sub

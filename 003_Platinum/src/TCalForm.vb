@@ -2,7 +2,7 @@ Imports Peldenor.App.Common
 
 Public Class TCalForm
 
-    Private Sub ProcessOffsetForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub TCalForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim calType As UInt16
         calType = DeviceProxy.ControllerInstance.ReadIntValue(CommandID.Cmd_TCAL_Type, 0)
         ' If the device reports a value outside 0 to 3, no option is selected here, so no method

@@ -108,7 +108,7 @@ Public Class TimeControl
     ''' <summary>
     ''' Runs on LostFocus, not on each keystroke.
     ''' </summary>
-    Private Sub Time_Display_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Time_Display.LostFocus
+    Private Sub Time_Display_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Time_Display.LostFocus
         If IgnoreChange = False Then ParseTime()
     End Sub
 End Class
