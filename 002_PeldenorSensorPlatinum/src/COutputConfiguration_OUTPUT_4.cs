@@ -19,7 +19,7 @@ namespace Peldenor.Sensor.Platinum
         private float _output_4_retran_reading_1;
         private float _output_4_retran_output_1;
         private float _output_4_retran_reading_2;
-        private float _output_4_retran_output_28;
+        private float _output_4_retran_output_2;
 
         #endregion
 
@@ -75,9 +75,9 @@ namespace Peldenor.Sensor.Platinum
             set { this._output_4_retran_reading_2 = value; }
         }
 
-        public float OUTPUT_4_RETRAN_OUTPUT_28{
-            get { return this._output_4_retran_output_28; }
-            set { this._output_4_retran_output_28 = value; }
+        public float OUTPUT_4_RETRAN_OUTPUT_2{
+            get { return this._output_4_retran_output_2; }
+            set { this._output_4_retran_output_2 = value; }
         }
 
         #endregion

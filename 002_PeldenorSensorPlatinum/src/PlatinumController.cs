@@ -817,7 +817,7 @@ namespace Peldenor.Sensor.Platinum
                 OUTPUT_4_RETRAN_READING_1 = ReadFloatValue(0x046A, 0), //0x046A OUTPUT_4_RETRAN_READING_1 Float 4 Current Units R/W #
                 OUTPUT_4_RETRAN_OUTPUT_1 = ReadFloatValue(0x046C, 0), //0x046C OUTPUT_4_RETRAN_OUTPUT_1 Float 4 Output RangeR/W #
                 OUTPUT_4_RETRAN_READING_2 = ReadFloatValue(0x046E, 0), //0x046E OUTPUT_4_RETRAN_READING_2 Float 4 Current Units R/W #
-                OUTPUT_4_RETRAN_OUTPUT_28 = ReadFloatValue(0x0470, 0), //0x0470 OUTPUT_4_RETRAN_OUTPUT_28 Float 4 Output RangeR/W #
+                OUTPUT_4_RETRAN_OUTPUT_2 = ReadFloatValue(0x0470, 0), //0x0470 OUTPUT_4_RETRAN_OUTPUT_2 Float 4 Output RangeR/W #
             };
         }
         /// <summary>
@@ -1427,7 +1427,7 @@ namespace Peldenor.Sensor.Platinum
             if (!WriteFloatValue(0x046A, val.OUTPUT_4_RETRAN_READING_1)) return false;//0x046A OUTPUT_4_RETRAN_READING_1 Float 4 Current Units R/W #
             if (!WriteFloatValue(0x046C, val.OUTPUT_4_RETRAN_OUTPUT_1)) return false;//0x046C OUTPUT_4_RETRAN_OUTPUT_1 Float 4 Output RangeR/W #
             if (!WriteFloatValue(0x046E, val.OUTPUT_4_RETRAN_READING_2)) return false;//0x046E OUTPUT_4_RETRAN_READING_2 Float 4 Current Units R/W #
-            if (!WriteFloatValue(0x0470, val.OUTPUT_4_RETRAN_OUTPUT_28)) return false;//0x0470 OUTPUT_4_RETRAN_OUTPUT_28 Float 4 Output RangeR/W #
+            if (!WriteFloatValue(0x0470, val.OUTPUT_4_RETRAN_OUTPUT_2)) return false;//0x0470 OUTPUT_4_RETRAN_OUTPUT_2 Float 4 Output RangeR/W #
 
             return true;
         }

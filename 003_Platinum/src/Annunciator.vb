@@ -103,16 +103,16 @@ Public Class Annunciator
         Mode_Select.Items.Add(New SelectItem("Alarm 1", 1))
         Mode_Select.Items.Add(New SelectItem("Alarm 2", 2))
         Dim Out_Num As Short
-        Dim Output_Base As Short
+        Dim Output_HW_Type As Short
 
         For Out_Num = 0 To 5
             ' Hardware words are 32 registers apart from 1024. Output 0 is at 1024, and output 2
             ' is at 1088.
-            Output_Base = Peldenor.App.Common.DeviceProxy.ControllerInstance.ReadIntValue(1024 + (Out_Num * 32), 0)
+            Output_HW_Type = Peldenor.App.Common.DeviceProxy.ControllerInstance.ReadIntValue(1024 + (Out_Num * 32), 0)
 
             ' Output codes are 3 plus the output index, giving 3 to 8, just below the fixed codes
             ' 9 to 14.
-            AddOutput(Output_Base, 3 + Out_Num)
+            AddOutput(Output_HW_Type, 3 + Out_Num)
         Next Out_Num
 
         Mode_Select.Items.Add(New SelectItem("RE.ON", 9))

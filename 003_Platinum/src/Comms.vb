@@ -12,7 +12,7 @@ Public Class Comms
 
     Private Sub Comms_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        Dim anInt As UInt32
+        Dim Device_Features As UInt32
 
         CommControls(0) = USB_CommControl
         CommControls(1) = ETH_CommControl
@@ -25,17 +25,17 @@ Public Class Comms
         SER_CommControl.Enabled = True
         Serial_Parameter_Box.Enabled = True
         'The following code checks product capabilities
-        anInt = DeviceProxy.ControllerInstance.ReadLongValue(4096, 0)
+        Device_Features = DeviceProxy.ControllerInstance.ReadLongValue(4096, 0)
 
-        Dim Product_Has_Ethernet_Option As Boolean = False
+        Dim Product_Lacks_Ethernet_Option As Boolean = False
         ' Bits 21 (2097152) and 22 (4194304) of the capability word at register 4096 decide the
         ' Ethernet and serial ports. A clear bit disables that port's controls.
-        Product_Has_Ethernet_Option = (anInt And 2097152UL) = 0UL
-        Dim Product_Has_Serial_Option As Boolean = ((anInt And 4194304UL) = 0UL)
-        If Product_Has_Ethernet_Option Then
+        Product_Lacks_Ethernet_Option = (Device_Features And 2097152UL) = 0UL
+        Dim Product_Lacks_Serial_Option As Boolean = ((Device_Features And 4194304UL) = 0UL)
+        If Product_Lacks_Ethernet_Option Then
             ETH_CommControl.Enabled = False
         End If
-        If Product_Has_Serial_Option Then
+        If Product_Lacks_Serial_Option Then
             SER_CommControl.Enabled = False
             Serial_Parameter_Box.Enabled = False
         End If

@@ -613,14 +613,14 @@ Public Class Configuration
     End Sub
 
     Private Sub Base_Program_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Base_Program_Button.Click
-        Dim err_code As I2C_ERRORS
+        Dim Write_OK As Boolean
         ' The combo index itself is written as the hardware output code, so the order of
         ' OutputsUtil.BaseOutputsOptions must match the codes the device expects.
         Dim val As UInt32 = BaseBoard_Select.SelectedIndex
 
-        err_code = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.HW_OUT_CONFIG, val)
+        Write_OK = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.HW_OUT_CONFIG, val)
 
-        If Not err_code Then
+        If Not Write_OK Then
             Program_Label.Visible = True
             Program_Label.Text = "WRITE PROTECTED"
         Else
@@ -641,7 +641,7 @@ Public Class Configuration
 
 
     Private Sub Exp_Program_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Exp_Program_Button.Click
-        Dim err_code As I2C_ERRORS
+        Dim Write_OK As Boolean
         Dim OutValue As UInt32
         Dim expectedValue As UInt32
         Dim runProgram As Boolean = True
@@ -664,8 +664,8 @@ Public Class Configuration
         If runProgram Then
 
 
-            err_code = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.HW_OUT_CONFIG, OutValue)
-            If Not err_code Then
+            Write_OK = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.HW_OUT_CONFIG, OutValue)
+            If Not Write_OK Then
                 Program_Label.Visible = True
                 Program_Label.Text = "WRITE PROTECTED"
                 Return
@@ -693,15 +693,15 @@ Public Class Configuration
     ''' failure.
     ''' </summary>
     Private Sub Model_Program_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Model_Program_Button.Click, Comm_Program_Button.Click
-        Dim err_code As I2C_ERRORS
+        Dim Write_OK As Boolean
         Dim RegRData As UInt32
 
 
         Program_Label.Visible = True
 
         '// Write Feature
-        err_code = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.DEVICE_FEATURE, Device_Features)
-        If Not err_code Then
+        Write_OK = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.DEVICE_FEATURE, Device_Features)
+        If Not Write_OK Then
             Program_Label.Visible = True
             Program_Label.Text = "WRITE PROTECTED"
         Else
@@ -718,8 +718,8 @@ Public Class Configuration
 
                 '// Write Configuration
                 Device_Config = _deviceConf.Value
-                err_code = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.DEVICE_CONFIG, Device_Config)
-                If Not err_code Then
+                Write_OK = DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.DEVICE_CONFIG, Device_Config)
+                If Not Write_OK Then
                     Program_Label.Text = "WRITE PROTECTED"
                     Refresh_Configuration()
                     Return
