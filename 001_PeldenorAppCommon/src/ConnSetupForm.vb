@@ -55,9 +55,7 @@ Public Class ConnSetupForm
     ''' Lets list controls show the command name.
     ''' </summary>
     Public Overrides Function ToString() As String
-      Dim tempStr As String
-      tempStr = CommandName
-      ToString = tempStr
+      ToString = CommandName
     End Function
   End Structure
 

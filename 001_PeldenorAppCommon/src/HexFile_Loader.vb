@@ -342,7 +342,7 @@ Public Class HexFile_Loader
         ' RecordSize must be at least 1, because with 0 the UInteger expression RecordSize - 1
         ' overflows.
         For Index As UInteger = 0 To RecordSize - 1
-            Data_Double = CInt(RecordData(Index))
+            Data_Double = RecordData(Index)
             DeviceProxy.I2CInstance.Write(Channel, Output_Address, BootStrap_Registers.DATA + Index, 0, Data_Double, 0)
         Next
 
@@ -434,7 +434,7 @@ Public Class HexFile_Loader
 
         If Me.ModuleAddress <> Enum_SmartModule_Address.SMART_SENSOR Then
             ' Only output modules get this extra controller write after the reset command.
-            DeviceProxy.ControllerInstance.WriteIntValue(576, CUShort(1))
+            DeviceProxy.ControllerInstance.WriteIntValue(576, 1)
         End If
     End Sub
 

@@ -13,8 +13,6 @@ Public Class I2CForm
         Call Refresh_Configuration()
     End Sub
     Public Function Refresh_Configuration() As Boolean
-        Dim status As Boolean = False
-
         Call Build_Command()
 
         ' Write stays hidden until the write data is edited.

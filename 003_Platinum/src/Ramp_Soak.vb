@@ -131,15 +131,13 @@ Public Class Ramp_Soak
     ''' </summary>
     Public Function Decode_Time(ByVal Time_Value As Integer) As Decimal
         Dim Minutes, Seconds As Integer
-        Dim Time_Number As Decimal
 
         Time_Value = Time_Value \ 1000    'Convert time base to seconds
 
         Seconds = Time_Value Mod 60       'Calculate number of seconds
         Time_Value = Time_Value \ 60      'Divide by 60 to get minutes
         Minutes = Time_Value Mod 60       'Calculate number of minutes
-        Time_Number = CDec(((Minutes * 100) + Seconds) / 100)
-        Decode_Time = Time_Number
+        Decode_Time = CDec(((Minutes * 100) + Seconds) / 100)
     End Function
     ''' <summary>
     ''' The reverse of Decode_Time. For example, 2.05 becomes 205, which is 2 min 5 s, giving 125000
@@ -148,7 +146,6 @@ Public Class Ramp_Soak
     Public Function Encode_Time(ByVal Time_Value As Decimal) As Integer
         Dim Seconds, Minutes As Integer
         Dim Minutes_Temp As Integer
-        Dim Total_Time As Integer
 
         Minutes_Temp = CInt(Time_Value * 100)    'Shift Decimal point 2 right
         ' A seconds part above 60 is carried into the minutes. For example, 1.75 becomes 175, then
@@ -157,10 +154,9 @@ Public Class Ramp_Soak
         If ((Minutes_Temp Mod 100) > 60) Then
             Minutes_Temp += 40
         End If
-        Minutes = CInt(Minutes_Temp \ 100)    'Isolate Minutes value (upper two digits)
+        Minutes = Minutes_Temp \ 100    'Isolate Minutes value (upper two digits)
         Seconds = Minutes_Temp Mod 100        'Isolate Seconds value (lower two digits)
-        Total_Time = ((Minutes * 60) + Seconds) * 1000
-        Encode_Time = Total_Time
+        Encode_Time = ((Minutes * 60) + Seconds) * 1000
     End Function
     Private Sub Display_Link_To_Label(ByVal Link As Integer, ByVal StartProfile_Value As Integer, ByVal CurrentProfile_Value As Integer)
         'If EndAction = "LINK" Then display link to constraints below otherwise "No Linking"

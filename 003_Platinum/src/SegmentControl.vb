@@ -8,8 +8,7 @@ Public Class SegmentControl
         Get
             ' This stays within Integer only up to 2,147,483 seconds. Beyond that the multiply
             ' throws OverflowException.
-            Dim res As Integer = Ramp_TimeValue * 1000
-            Return (res)
+            Return Ramp_TimeValue * 1000
         End Get
         Set(ByVal value As Integer)
             ' The value is in thousandths of a second and is stored as whole seconds. The division
@@ -21,8 +20,7 @@ Public Class SegmentControl
     End Property
     Public Property Soak_Time_Value() As Integer
         Get
-            Dim res As Integer = Soak_TimeValue * 1000
-            Return (res)
+            Return Soak_TimeValue * 1000
         End Get
         Set(ByVal value As Integer)
             If (value >= 0) Then Soak_TimeValue = value / 1000
