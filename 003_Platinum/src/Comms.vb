@@ -25,7 +25,7 @@ Public Class Comms
         SER_CommControl.Enabled = True
         Serial_Parameter_Box.Enabled = True
         'The following code checks product capabilities
-        Device_Features = DeviceProxy.ControllerInstance.ReadLongValue(4096, 0)
+        Device_Features = DeviceProxy.ControllerInstance.ReadLongValue(PlatinumRegisters.DEVICE_FEATURE, 0)
 
         Dim Product_Lacks_Ethernet_Option As Boolean = False
         ' Bits 21 (2097152) and 22 (4194304) of the capability word at register 4096 decide the

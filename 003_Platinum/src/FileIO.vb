@@ -92,9 +92,9 @@ Module FileIO
 
             'Save so later file dialogs start from here
             My.Settings.ProjectPath = Path.GetDirectoryName(ThisFile)
-            ' Every exit path below calls Set_Run_Mode(1) again, so the controller is not left in
-            ' the mode set by Set_Run_Mode(0).
-            Form1.Set_Run_Mode(1)
+            ' Every exit path below calls Set_Run_Mode(RunMode.Disable) again, so the controller is not
+            ' left in the mode set by Set_Run_Mode(0).
+            Form1.Set_Run_Mode(Form1.RunMode.Disable)
             Form1.Set_Run_Mode(0)
 
             'Read and parse each line of the file
@@ -154,7 +154,7 @@ Module FileIO
                         If Not Platinum_Found Then
                             MsgBox("Invalid File Format, missing %Platinum")
                             DataFile.Close()
-                            Form1.Set_Run_Mode(1)
+                            Form1.Set_Run_Mode(Form1.RunMode.Disable)
                             ShowProgress.Close()
                             Exit Sub
                         End If
@@ -165,7 +165,7 @@ Module FileIO
                             If InputData.Length < 2 Then
                                 MsgBox("Invalid file record: " & Str)
                                 DataFile.Close()
-                                Form1.Set_Run_Mode(1)
+                                Form1.Set_Run_Mode(Form1.RunMode.Disable)
                                 ShowProgress.Close()
                                 Exit Sub
                             End If
@@ -234,19 +234,19 @@ Module FileIO
             Loop
             MsgBox("Bad Data entry: " & Str)
             DataFile.Close()
-            Form1.Set_Run_Mode(1)
+            Form1.Set_Run_Mode(Form1.RunMode.Disable)
             ShowProgress.Close()
             Exit Sub
         Catch ex As Exception
             MsgBox("File Read access denied <" & ThisFile & ">" & vbCrLf & ex.ToString & vbCrLf & "[" & Str & "]")
             ' DataFile is still StreamReader.Null if opening failed, so Close is skipped.
             If DataFile IsNot StreamReader.Null Then DataFile.Close()
-            Form1.Set_Run_Mode(1)
+            Form1.Set_Run_Mode(Form1.RunMode.Disable)
             ShowProgress.Close()
             Exit Sub
         End Try
 
-        Form1.Set_Run_Mode(1)
+        Form1.Set_Run_Mode(Form1.RunMode.Disable)
         DataFile.Close()
         ShowProgress.Close()
     End Sub
@@ -290,7 +290,7 @@ Module FileIO
         End If
 
         'Shut down profile and set run mode to programming
-        Form1.Set_Run_Mode(1)
+        Form1.Set_Run_Mode(Form1.RunMode.Disable)
         Form1.Set_Run_Mode(0)
 
         Dim Device_ID, Version As UInteger
@@ -387,12 +387,12 @@ Module FileIO
             ' on open.
             MsgBox("File Write access denied <" & ThisFile & ">" & vbCrLf & ex.ToString & vbCrLf & "[" & Str & "]")
             If DataFile IsNot StreamWriter.Null Then DataFile.Close()
-            Form1.Set_Run_Mode(1)
+            Form1.Set_Run_Mode(Form1.RunMode.Disable)
             ShowProgress.Close()
             Exit Sub
         End Try
 
-        Form1.Set_Run_Mode(1)
+        Form1.Set_Run_Mode(Form1.RunMode.Disable)
         DataFile.Close()
 
         ShowProgress.Close()

@@ -13,7 +13,7 @@ Public Class Manual_Control
     ''' </summary>
     Private Sub Disable_Select_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Disable_Select.CheckedChanged, Me.FormClosing
         If Disable_Select.Checked = True Then
-            Form1.Set_Run_Mode((1))
+            Form1.Set_Run_Mode(Form1.RunMode.Disable)
             Output_Slider.Enabled = False
             Input_Slider.Enabled = False
             ' Unchecking these raises their CheckedChanged handlers, whose Else branches disable
@@ -38,7 +38,7 @@ Public Class Manual_Control
         If Output_Select.Checked = True Then
             Output_Slider.Enabled = True
 
-            Form1.Set_Run_Mode((3))
+            Form1.Set_Run_Mode(Form1.RunMode.Output_Direct)
         Else
             Output_Slider.Enabled = False
         End If
@@ -48,7 +48,7 @@ Public Class Manual_Control
     Private Sub Input_Select_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Input_Select.CheckedChanged
         If Input_Select.Checked = True Then
             Input_Slider.Enabled = True
-            Form1.Set_Run_Mode((2))
+            Form1.Set_Run_Mode(Form1.RunMode.Relative_Only)
         Else
             Input_Slider.Enabled = False
         End If

@@ -15,12 +15,12 @@ Public Class Miscellaneous
         ' Each output's register block starts 0x20 (32) after the previous one, e.g. output 3 at
         ' 0x440 = 1088. The loops add fixed offsets to these bases, so they must be set before
         ' Output_Break_Refresh runs, since the designer leaves them at 0.
-        OutputBreak1.Base_Register = &H400
-        OutputBreak2.Base_Register = &H420
-        OutputBreak3.Base_Register = &H440
-        OutputBreak4.Base_Register = &H460
-        OutputBreak5.Base_Register = &H480
-        OutputBreak6.Base_Register = &H4A0
+        OutputBreak1.Base_Register = PlatinumRegisters.Output_1_base
+        OutputBreak2.Base_Register = PlatinumRegisters.Output_2_base
+        OutputBreak3.Base_Register = PlatinumRegisters.Output_3_base
+        OutputBreak4.Base_Register = PlatinumRegisters.Output_4_base
+        OutputBreak5.Base_Register = PlatinumRegisters.Output_5_base
+        OutputBreak6.Base_Register = PlatinumRegisters.Output_6_base
 
         Output_Breaks(0) = OutputBreak1
         Output_Breaks(1) = OutputBreak2

@@ -14,7 +14,7 @@ Public Class Output_Config
         ' The selected index is written as the setting with no mapping.
         NewHWSetting = CUInt(BaseBoard_Select.SelectedIndex)
 
-        DeviceProxy.ControllerInstance.WriteLongValue(4128, NewHWSetting)
+        DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.HW_OUT_CONFIG, NewHWSetting)
 
         Program_Label.Visible = True
         ' Repaints now so the WAIT label is visible before Sleep blocks the UI thread.
@@ -40,16 +40,16 @@ Public Class Output_Config
         ' Smart output choices map to settings 15, 16 and 17, so index 1 writes 16.
         Select Case ExpBoard_Select.SelectedIndex
             Case 0
-                NewHWSetting = 15
+                NewHWSetting = PlatinumHWOutputConfig.NOT_OK
             Case 1
-                NewHWSetting = 16
+                NewHWSetting = PlatinumHWOutputConfig.SMART_ANALOG
             Case 2
-                NewHWSetting = 17
+                NewHWSetting = PlatinumHWOutputConfig.SMART_RELAY
             Case Else
                 MsgBox("Invalid selection detected")
         End Select
 
-        DeviceProxy.ControllerInstance.WriteLongValue(4128, NewHWSetting)
+        DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.HW_OUT_CONFIG, NewHWSetting)
 
         Program_Label.Visible = True
         Me.Refresh()
@@ -91,27 +91,27 @@ Public Class Output_Config
 
         ' The base board is read at I2C address 80. Offset 4 is shown as the version and offset 0
         ' as the device ID, and the smart and isolated boards use 96 and 98 the same way.
-        smart.Read(0, 80, 4, CType(4, Peldenor.Sensor.SmartSensor.I2C_Datatypes), BaseFWVers, 0)
+        smart.Read(0, 80, 4, I2C_Datatypes.I2C_LONG, BaseFWVers, 0)
         Base_Version_Display.Text = Peldenor.Sensor.ConvertUtil.VersionToString(BaseFWVers)
 
-        smart.Read(0, 80, 0, CType(4, Peldenor.Sensor.SmartSensor.I2C_Datatypes), BaseFWVers, 0)
+        smart.Read(0, 80, 0, I2C_Datatypes.I2C_LONG, BaseFWVers, 0)
         ' The device ID is shown as eight upper-case hex digits, zero padded.
         Base_DeviceID_Display.Text = BaseFWVers.ToString("X8")
 
         '*** Get Expansion Board Information ***
         ExpFWVers = BaseFWVers
-        smart.Read(0, 96, 4, CType(4, Peldenor.Sensor.SmartSensor.I2C_Datatypes), ExpFWVers, 0)
+        smart.Read(0, 96, 4, I2C_Datatypes.I2C_LONG, ExpFWVers, 0)
         Exp_Version_Display.Text = Peldenor.Sensor.ConvertUtil.VersionToString(ExpFWVers)
 
-        smart.Read(0, 96, 0, CType(4, Peldenor.Sensor.SmartSensor.I2C_Datatypes), ExpFWVers, 0)
+        smart.Read(0, 96, 0, I2C_Datatypes.I2C_LONG, ExpFWVers, 0)
         Exp_DeviceID_Display.Text = ExpFWVers.ToString("X8")
 
         IsolatedDeviceID = ExpFWVers
-        smart.Read(0, 98, 0, CType(4, Peldenor.Sensor.SmartSensor.I2C_Datatypes), IsolatedDeviceID, 0)
+        smart.Read(0, 98, 0, I2C_Datatypes.I2C_LONG, IsolatedDeviceID, 0)
         Isolated_DeviceID_Display.Text = IsolatedDeviceID.ToString("X8")
 
         IsolatedFWVers = IsolatedDeviceID
-        smart.Read(0, 98, 4, CType(4, Peldenor.Sensor.SmartSensor.I2C_Datatypes), IsolatedFWVers, 0)
+        smart.Read(0, 98, 4, I2C_Datatypes.I2C_LONG, IsolatedFWVers, 0)
         Me.Isolated_Version_Display.Text = Peldenor.Sensor.ConvertUtil.VersionToString(IsolatedFWVers)
 
 
@@ -188,106 +188,106 @@ Public Class Output_Config
         Select Case NewHWSetting
             Case 1
                 modules(0) = CType(19, OutputModules)
-                types(0) = CType(0, OutputTypes)
-                regs(0) = CType(1120, PlatinumRegisters)
+                types(0) = OutputTypes.Null
+                regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(21, OutputModules)
-                types(1) = CType(0, OutputTypes)
-                regs(1) = CType(1152, PlatinumRegisters)
+                types(1) = OutputTypes.Null
+                regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(22, OutputModules)
-                types(2) = CType(32, OutputTypes)
-                regs(2) = CType(1184, PlatinumRegisters)
+                types(2) = OutputTypes.IAN
+                regs(2) = PlatinumRegisters.A6_CONFIG
 
             Case 2
                 modules(0) = CType(18, OutputModules)
-                types(0) = CType(64, OutputTypes)
-                regs(0) = CType(1120, PlatinumRegisters)
+                types(0) = OutputTypes.IDC
+                regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(20, OutputModules)
-                types(1) = CType(64, OutputTypes)
-                regs(1) = CType(1152, PlatinumRegisters)
+                types(1) = OutputTypes.IDC
+                regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(23, OutputModules)
-                types(2) = CType(0, OutputTypes)
-                regs(2) = CType(1184, PlatinumRegisters)
+                types(2) = OutputTypes.Null
+                regs(2) = PlatinumRegisters.A6_CONFIG
 
             Case 3
                 modules(0) = CType(18, OutputModules)
-                types(0) = CType(64, OutputTypes)
-                regs(0) = CType(1120, PlatinumRegisters)
+                types(0) = OutputTypes.IDC
+                regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(20, OutputModules)
-                types(1) = CType(64, OutputTypes)
-                regs(1) = CType(1152, PlatinumRegisters)
+                types(1) = OutputTypes.IDC
+                regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(22, OutputModules)
-                types(2) = CType(32, OutputTypes)
-                regs(2) = CType(1184, PlatinumRegisters)
+                types(2) = OutputTypes.IAN
+                regs(2) = PlatinumRegisters.A6_CONFIG
 
             Case 4
                 modules(0) = CType(19, OutputModules)
-                types(0) = CType(0, OutputTypes)
-                regs(0) = CType(1120, PlatinumRegisters)
+                types(0) = OutputTypes.Null
+                regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(20, OutputModules)
-                regs(1) = CType(1152, PlatinumRegisters)
+                regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(22, OutputModules)
-                types(2) = CType(32, OutputTypes)
-                regs(2) = CType(1184, PlatinumRegisters)
+                types(2) = OutputTypes.IAN
+                regs(2) = PlatinumRegisters.A6_CONFIG
 
             Case 5
                 modules(0) = CType(18, OutputModules)
-                types(0) = CType(64, OutputTypes)
-                regs(0) = CType(1120, PlatinumRegisters)
+                types(0) = OutputTypes.IDC
+                regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(21, OutputModules)
-                types(1) = CType(0, OutputTypes)
-                regs(1) = CType(1152, PlatinumRegisters)
+                types(1) = OutputTypes.Null
+                regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(22, OutputModules)
-                types(2) = CType(32, OutputTypes)
-                regs(2) = CType(1184, PlatinumRegisters)
+                types(2) = OutputTypes.IAN
+                regs(2) = PlatinumRegisters.A6_CONFIG
 
             Case 6
                 modules(0) = CType(19, OutputModules)
-                types(0) = CType(0, OutputTypes)
-                regs(0) = CType(1120, PlatinumRegisters)
+                types(0) = OutputTypes.Null
+                regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(20, OutputModules)
-                types(1) = CType(64, OutputTypes)
-                regs(1) = CType(1152, PlatinumRegisters)
+                types(1) = OutputTypes.IDC
+                regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(23, OutputModules)
-                types(2) = CType(0, OutputTypes)
-                regs(2) = CType(1184, PlatinumRegisters)
+                types(2) = OutputTypes.Null
+                regs(2) = PlatinumRegisters.A6_CONFIG
 
             Case 7
                 modules(0) = CType(18, OutputModules)
-                types(0) = CType(64, OutputTypes)
-                regs(0) = CType(1120, PlatinumRegisters)
+                types(0) = OutputTypes.IDC
+                regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(21, OutputModules)
-                types(1) = CType(0, OutputTypes)
-                regs(1) = CType(1152, PlatinumRegisters)
+                types(1) = OutputTypes.Null
+                regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(23, OutputModules)
-                types(2) = CType(0, OutputTypes)
-                regs(2) = CType(1184, PlatinumRegisters)
+                types(2) = OutputTypes.Null
+                regs(2) = PlatinumRegisters.A6_CONFIG
 
             Case Else
                 modules(0) = CType(19, OutputModules)
-                types(0) = CType(0, OutputTypes)
-                regs(0) = CType(1120, PlatinumRegisters)
+                types(0) = OutputTypes.Null
+                regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(21, OutputModules)
-                types(1) = CType(0, OutputTypes)
-                regs(1) = CType(1152, PlatinumRegisters)
+                types(1) = OutputTypes.Null
+                regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(23, OutputModules)
-                types(2) = CType(0, OutputTypes)
-                regs(2) = CType(1184, PlatinumRegisters)
+                types(2) = OutputTypes.Null
+                regs(2) = PlatinumRegisters.A6_CONFIG
         End Select
 
         ' Each of the three modules is written to register 4128 in turn, then its result register
@@ -295,11 +295,11 @@ Public Class Output_Config
         ' are never written.
         For i As Int16 = 0 To 2
             ' Entries whose module code is 1 are skipped. They are neither written nor checked.
-            If modules(i) <> CType(1, OutputModules) Then
+            If modules(i) <> OutputModules.None Then
                 Program_Label.Text = "PROGRAMMING"
                 ' A return of 0 from the write is shown as "WRITE PROTECTED". The sub then leaves
                 ' without refreshing, so the label stays on screen.
-                If DeviceProxy.ControllerInstance.WriteLongValue(4128, CUInt(modules(i))) = 0 Then
+                If DeviceProxy.ControllerInstance.WriteLongValue(PlatinumRegisters.HW_OUT_CONFIG, CUInt(modules(i))) = 0 Then
                     Program_Label.Text = "WRITE PROTECTED"
                     Exit Sub
                 End If

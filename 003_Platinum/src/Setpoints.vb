@@ -118,20 +118,20 @@ Public Class Setpoints
 
         'Setpoint 1 value, then setpoint 2
         Dim Value As Single = Convert.ToSingle(Setpoint_1_Value.Value)
-        ControllerInstance.WriteFloatValue(738, Value)
+        ControllerInstance.WriteFloatValue(REG_SETPOINT1, Value)
 
         ' If neither button is checked, deviation mode (1) is written.
         If Setpoint_2_Absolute_Button.Checked Then
-            Mode = 0
+            Mode = Setpoint_Modes.Absolute
         Else
-            Mode = 1
+            Mode = Setpoint_Modes.Deviation
         End If
-        ControllerInstance.WriteIntValue(744, Mode)
+        ControllerInstance.WriteIntValue(REG_SETPOINT2_MODE, Mode)
         ' Both the threshold and the deviation are written whatever the mode is.
         Value = Convert.ToSingle(Setpoint_2_Absolute.Value)
-        ControllerInstance.WriteFloatValue(746, Value)
+        ControllerInstance.WriteFloatValue(REG_SETPOINT2_THRESHOLD, Value)
         Value = Convert.ToSingle(Setpoint_2_Deviation.Value)
-        ControllerInstance.WriteFloatValue(748, Value)
+        ControllerInstance.WriteFloatValue(REG_SETPOINT2_DEVIATION, Value)
         ' Writing to the device changes no control, so the button stays hidden until the next
         ' edit.
         Update_Button.Visible = False

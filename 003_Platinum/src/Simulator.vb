@@ -54,9 +54,9 @@ Public Class Simulator
         ' A Tag other than 0 or 1 returns False before any register is written.
         Select Case simCtrl.Tag
             Case 0
-                newOffset = &H6C0
+                newOffset = PlatinumRegisters.P_Simulator_Base_Address
             Case 1
-                newOffset = &H6E0
+                newOffset = PlatinumRegisters.P_Simulator_Base_Address + MB_Simulator_Registers.P_MB_Sim_Block_Size
             Case Else
                 Update_Simulator_Configuration = False
                 Exit Function
