@@ -14,11 +14,14 @@ Public Class CommunicationLogForm
     Private Shared ErrorCount As Integer
     Private Shared TransactionCount As Integer
     Private Shared LogMessages As BindingList(Of ModbusLogEntry)
+    Private Shared ReadOnly LogLock As New Object
 #End Region
 
 #Region "UI"
     Private Sub ClearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearButton.Click
-        LogMessages.Clear()
+        SyncLock LogLock
+            LogMessages.Clear()
+        End SyncLock
     End Sub
 
     Private Sub btnSaveTransaction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveTransaction.Click
@@ -33,14 +36,16 @@ Public Class CommunicationLogForm
 
             ' Held while enumerating so LogModbus cannot add an entry mid-write, which would make
             ' the For Each throw.
-            SyncLock Me
-                For Each Line In LogMessages
-                    ' One line per entry: timestamp, command, response.
-                    w.WriteLine(String.Format("{0},{1},{2}", Line.Timestamp, Line.Command, Line.Response))
-                Next
-            End SyncLock
-
-            w.Close()
+            Try
+                SyncLock LogLock
+                    For Each Line In LogMessages
+                        ' One line per entry: timestamp, command, response.
+                        w.WriteLine(String.Format("{0},{1},{2}", Line.Timestamp, Line.Command, Line.Response))
+                    Next
+                End SyncLock
+            Finally
+                w.Close()
+            End Try
 
             MessageBox.Show(String.Format("Data saved to {0}", dlg.FileName))
         End If
@@ -53,7 +58,7 @@ Public Class CommunicationLogForm
 
     Public Sub Log(ByRef str As String) Implements ILogger.Log
 
-        SyncLock Me
+        SyncLock LogLock
             Dim LogEntry As New ModbusLogEntry
             ' Plain messages go in the Timestamp field, leave Command and Response empty, and do
             ' not change the counters.
@@ -64,8 +69,12 @@ Public Class CommunicationLogForm
     End Sub
 
     Private Sub LogModbus(ByVal cmd As String, ByVal rsp As String)
+        If Me.InvokeRequired Then
+            Me.BeginInvoke(New Action(Of String, String)(AddressOf LogModbus), cmd, rsp)
+            Return
+        End If
 
-        SyncLock Me
+        SyncLock LogLock
             ' Milliseconds keep entries made within the same second apart.
             Dim LogTime As String = Date.Now.ToString("MM/dd/yyyy HH:mm:ss.fff", Globalization.CultureInfo.CurrentCulture)
 
@@ -94,7 +103,9 @@ Public Class CommunicationLogForm
         If DeviceProxy.ControllerInstance Is Nothing = False Then
             DeviceProxy.ControllerInstance.LoggingHandler = New TransactionLoggingHandler(AddressOf LogModbus)
         End If
-        LogMessages = New BindingList(Of ModbusLogEntry)
+        If LogMessages Is Nothing Then
+            LogMessages = New BindingList(Of ModbusLogEntry)
+        End If
         dgvLogs.DataSource = LogMessages
 
         Display_Data.Checked = My.Settings.DisplayTransactions
@@ -119,7 +130,7 @@ Public Class CommunicationLogForm
 
     'should only be called on the UI Thread...
     Public Sub RefreshTransactionWindowText()
-        SyncLock Me
+        SyncLock LogLock
             TransCountDisplay.Text = TransactionCount
             ErrorCountDisplay.Text = ErrorCount
 
@@ -139,6 +150,7 @@ Public Class CommunicationLogForm
     ''' </summary>
     Private Sub CommunicationLogForm_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
+        My.Settings.DisplayTransactions = Display_Data.Checked
         My.Settings.Save()
 
         If DeviceProxy.ControllerInstance Is Nothing = False Then
