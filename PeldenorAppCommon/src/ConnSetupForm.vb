@@ -333,7 +333,12 @@ Public Class ConnSetupForm
         Dim TcpParam As New TCPCommParams
         TcpParam.DeviceAddress = IP_Address_Box.Text
         TcpParam.EndPointAddress = Convert.ToInt32(NumDeviceAddress.Value)
-        TcpParam.Port = Port_Box.Text
+        Dim portNumber As Integer
+        If Not Integer.TryParse(Port_Box.Text, portNumber) Then
+          MessageBox.Show("Port must be a whole number.")
+          Return
+        End If
+        TcpParam.Port = portNumber
         TcpParam.CommandTimeout = 1000
         param = TcpParam
 

@@ -9,14 +9,21 @@ Public Class Ethernet_Options
     End Sub
 
     Private Sub Apply_Button_Click(sender As System.Object, e As System.EventArgs) Handles Apply_Button.Click
+        Dim portNumber As Integer
+        If Save_As_Defaults.Checked AndAlso Not Integer.TryParse(Port_Box.Text, portNumber) Then
+            System.Windows.Forms.MessageBox.Show("Port must be a whole number.", "Ethernet Options")
+            Port_Box.Focus()
+            Exit Sub
+        End If
+
         ' The caller reads these fields after OK; they change even when defaults aren't saved.
         Me.IP_Address = IP_Address_Box.Text
         Me.Port = Port_Box.Text
 
         If Save_As_Defaults.Checked Then
             My.Settings.IP_Address = Me.IP_Address
-            ' CInt throws on empty or non-numeric port text, so DialogResult is never set to OK.
-            My.Settings.Port = CInt(Me.Port)
+            ' The port text was checked as a whole number above.
+            My.Settings.Port = portNumber
         End If
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -30,6 +30,12 @@ Public Class OptionsTests
         Assert.Equal({"10.0.0.5", "2000"}, {form.IP_Address, form.Port})
         form.Show()
         form.IP_Address_Box.Text = "127.0.0.1"
+        form.Port_Box.Text = ""
+        Using modal As New ModalDriver()
+            form.Apply_Button.PerformClick()
+            Assert.Equal("Port must be a whole number.", Assert.Single(modal.Messages))
+        End Using
+        Assert.Equal(2000, Settings.Port)
         form.Port_Box.Text = "1502"
         form.Apply_Button.PerformClick()
 
