@@ -188,6 +188,7 @@ Public Class HexFile_Loader
                     If (File_ln.StartsWith(":") = False) Then
 
                         MsgBox("Invalid file format: " & File_ln)
+                        sr.Close()
                         Exit Sub
 
                     End If
