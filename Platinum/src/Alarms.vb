@@ -162,7 +162,7 @@ Public Class Alarms
 
         alarmCtrl.Update_Button.Visible = False
 
-        Update_Alarm_Configuration = False
+        Update_Alarm_Configuration = True
 
     End Function
 
