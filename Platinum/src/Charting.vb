@@ -113,10 +113,11 @@ Public Class Charting
     Public Sub Update_Process_Chart()
         ' Taken once, so all six points share one X value and one elapsed time.
         Dim ts As Date = Now
+        Dim n As Integer = ValueDic(StrPV).Count
 
         Try
             ' If a read throws, the reads after it are skipped and no CSV row is written. The
-            ' chart points below still use each list's Last value.
+            ' readings already added on this tick are removed and the chart is not updated.
             ValueDic(StrPV).Add(DeviceProxy.ControllerInstance.ReadFloatValue(&H210, 0))
             ValueDic(StrPS).Add(DeviceProxy.ControllerInstance.ReadFloatValue(&H224, 0))
             ValueDic(StrSP1).Add(DeviceProxy.ControllerInstance.ReadFloatValue(&H220, 0))
@@ -130,13 +131,17 @@ Public Class Charting
                 ' in Charting_Load and btnClear_Click.
                 _fileWriter.WriteLine(String.Format("{0}," & _
                                                     "{1},{2},{3}," & _
-                                                    "{4},{5},{6}", Now.ToString("hh:mm:ss.fff yyyy-MM-dd"),
+                                                    "{4},{5},{6}", Now.ToString("HH:mm:ss.fff yyyy-MM-dd"),
                                                     ValueDic(StrPV).Last, ValueDic(StrPS).Last, ValueDic(StrCV).Last,
                                                      ValueDic(StrCV_2).Last, ValueDic(StrSP1).Last, ValueDic(StrSP2).Last))
             Catch ex As Exception
             End Try
             _mutex.ReleaseMutex()
         Catch
+            For Each key As String In New String() {StrPV, StrPS, StrSP1, StrSP2, StrCV, StrCV_2}
+                If ValueDic(key).Count > n Then ValueDic(key).RemoveAt(n)
+            Next
+            Return
         End Try
 
         Dim telapse As Double = (ts - LogStartTime).TotalMilliseconds
@@ -195,20 +200,27 @@ Public Class Charting
         If SaveDialog.ShowDialog() = DialogResult.OK Then
             ' Use application's built-in My.Computer object
             ' to perform file copy
+            Dim saveError As Exception = Nothing
             _mutex.WaitOne()
             Try
                 ' Closing the writer flushes it and releases the file before the copy. Reopening
                 ' in Append mode makes later rows follow the rows already saved.
                 _fileWriter.Close()
-                My.Computer.FileSystem.CopyFile(_tempFileName, SaveDialog.FileName, True)
-
-                _tempfile = New IO.FileStream(_tempFileName, IO.FileMode.Append, IO.FileAccess.Write)
-                _fileWriter = New IO.StreamWriter(_tempfile)
+                Try
+                    My.Computer.FileSystem.CopyFile(_tempFileName, SaveDialog.FileName, True)
+                Finally
+                    _tempfile = New IO.FileStream(_tempFileName, IO.FileMode.Append, IO.FileAccess.Write)
+                    _fileWriter = New IO.StreamWriter(_tempfile)
+                End Try
 
             Catch ex As Exception
-
+                saveError = ex
             End Try
             _mutex.ReleaseMutex()
+            If saveError IsNot Nothing Then
+                MessageBox.Show(String.Format("Data not saved: {0}", saveError.Message))
+                Return
+            End If
             MessageBox.Show(String.Format("Data saved to {0}", SaveDialog.FileName))
             IsDirt = False
         End If
@@ -279,13 +291,17 @@ Public Class Charting
             If res = Windows.Forms.DialogResult.Yes Then
                 ' The sender is not used by the save handler, so any value works.
                 btnSaveChartData_Click(vbNull, New EventArgs)
+                If CType(IsDirt, Boolean) Then
+                    e.Cancel = True
+                    Return
+                End If
             ElseIf res = Windows.Forms.DialogResult.Cancel Then
                 e.Cancel = True
                 Return
             End If
         End If
-        ' Runs after Yes or No, but not after Cancel, which returns above and leaves the file
-        ' open.
+        ' Runs after No or a completed save, but not after Cancel or an unfinished save, which
+        ' return above and leave the file open.
         _fileWriter.Close()
         _tempfile.Close()
 
@@ -345,6 +361,7 @@ Public Class Charting
         ValueDic(StrSP2).Clear()
         ValueDic(StrCV).Clear()
         ValueDic(StrCV_2).Clear()
+        LogStartTime = Now
 
         _tempfile.Close()
         System.IO.File.Delete(_tempFileName)
