@@ -30,8 +30,6 @@ Public Class CommControl
 
         End Set
     End Property
-    Private Current_Protocol As Protocol_Modes
-    Private Current_Terminator As Record_Terminators
 
     Public Property Channel_Name() As String
         Get
@@ -55,7 +53,7 @@ Public Class CommControl
 
     Public Property Protocol() As Protocol_Modes
         Get
-            Return Current_Protocol
+            Return If(Modbus_Protocol.Checked, Protocol_Modes.MODBUS, Protocol_Modes.PELDENOR)
         End Get
 
         Set(ByVal value As Protocol_Modes)
@@ -71,7 +69,7 @@ Public Class CommControl
 
     Public Property Peldenor_Mode() As Peldenor_Modes
         Get
-            Return CType(Current_Protocol, Peldenor_Modes)
+            Return If(Peldenor_Cont_Mode.Checked, Peldenor_Modes.CONTINUOUS, Peldenor_Modes.COMMAND)
         End Get
         Set(ByVal value As Peldenor_Modes)
             Select Case value
@@ -85,7 +83,7 @@ Public Class CommControl
     End Property
     Public Property Modbus_Mode() As Modbus_Modes
         Get
-            Return CType(Current_Protocol, Modbus_Modes)
+            Return If(Modbus_Ascii.Checked, Modbus_Modes.ASCII, Modbus_Modes.RTU)
         End Get
         Set(ByVal value As Modbus_Modes)
             ' A value with no button, such as PDU, leaves the current selection as it was.
@@ -159,10 +157,9 @@ Public Class CommControl
 
     Public Property Record_Terminator() As Record_Terminators
         Get
-            Return Current_Terminator
+            Return If(CR_LF.Checked, Record_Terminators.CR_LF, Record_Terminators.CR)
         End Get
         Set(ByVal value As Record_Terminators)
-            Current_Terminator = value
             ' Any value other than CR_LF selects CR.
             If value = Record_Terminators.CR_LF Then
                 CR_LF.Checked = True
