@@ -442,9 +442,6 @@ Module FileIO
         Tuning_Database.Clear()
         Simulator_Database.Clear()
 
-        DataFile = My.Computer.FileSystem.OpenTextFileReader(DB_Filename)
-        DataFile = StreamReader.Null
-
         Try
             DataFile = My.Computer.FileSystem.OpenTextFileReader(DB_Filename)
 
