@@ -127,10 +127,13 @@ Public Class Manual_Control_Direct
 
     Private Sub Output_Display_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Output_Display.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' The text is converted to Integer implicitly, so non-numeric text or a value outside
-            ' 0 to 100 throws here.
-            Output_Slider.Value = Output_Display.Text
-            UpdateOutput()
+            ' The text is rounded to a whole number, and non-numeric text or a value outside
+            ' 0 to 100 is ignored.
+            Dim NewValue As Double
+            If Double.TryParse(Output_Display.Text, NewValue) AndAlso Math.Round(NewValue) >= Output_Slider.Minimum AndAlso Math.Round(NewValue) <= Output_Slider.Maximum Then
+                Output_Slider.Value = CInt(NewValue)
+                UpdateOutput()
+            End If
         End If
     End Sub
 
@@ -138,8 +141,11 @@ Public Class Manual_Control_Direct
         If e.KeyCode = Keys.Enter Then
             ' Same conversion as the output box, and the limits follow the range chosen in
             ' Input_Range.
-            Input_Slider.Value = Input_Display.Text
-            ProcessInputUpdate()
+            Dim NewValue As Double
+            If Double.TryParse(Input_Display.Text, NewValue) AndAlso Math.Round(NewValue) >= Input_Slider.Minimum AndAlso Math.Round(NewValue) <= Input_Slider.Maximum Then
+                Input_Slider.Value = CInt(NewValue)
+                ProcessInputUpdate()
+            End If
         End If
     End Sub
 

@@ -100,6 +100,9 @@ Public Class LiveValuesTests
         direct.Output_Display.Text = "50"
         Raise(direct.Output_Display, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.Equal(32768US, controller.ReadIntValue(&H43F))
+        direct.Output_Display.Text = "abc"
+        Raise(direct.Output_Display, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.Equal(32768US, controller.ReadIntValue(&H43F))
         direct.Close()
         Assert.Equal(1US, controller.ReadIntValue(576))
     End Sub
