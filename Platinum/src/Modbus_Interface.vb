@@ -175,12 +175,20 @@ Public Class Modbus_Interface
 
     Private Sub Refresh_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Refresh_Timer.Tick
         If Auto_Refresh_Enable.Checked = True Then
-            ' Repeats whichever of Read or Write was pressed last.
-            If Write_Mode Then
-                Write_Modbus()
-            Else
-                Read_Modbus()
-            End If
+            ' Pauses the timer while a pass runs, so a message box cannot be opened again by later ticks.
+            Refresh_Timer.Stop()
+            Try
+                ' Repeats whichever of Read or Write was pressed last.
+                If Write_Mode Then
+                    Write_Modbus()
+                Else
+                    Read_Modbus()
+                End If
+            Finally
+                If Auto_Refresh_Enable.Checked Then
+                    Refresh_Timer.Start()
+                End If
+            End Try
         End If
     End Sub
 
