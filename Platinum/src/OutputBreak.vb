@@ -96,17 +96,17 @@ Public Class OutputBreak
                     Type_Display.Text = "IAN" & temp
                 Case OutputTypes.IDC
                     Type_Display.Text = "IDC" & temp
-                ' These types match but set no text, so the box keeps whatever text it showed
-                ' before.
+                ' These types show their type name followed by the output number.
                 Case OutputTypes.SSRD, OutputTypes.FDTR, OutputTypes.SSRS
+                    Type_Display.Text = CType(CInt(value) And PlatinumSharedVariables.Output_Type_Mask, OutputTypes).ToString() & temp
             End Select
 
         End Set
     End Property
 
     Private Sub Break_Enabled_Box_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Break_Enabled_Box.CheckedChanged
-        Break_Deviation.Enabled = Break_Enabled_Box.Checked
-        Break_Timeout.Enabled = Break_Enabled_Box.Checked
+        Break_Deviation.Enabled = Break_Enabled_Box.Enabled And Break_Enabled_Box.Checked
+        Break_Timeout.Enabled = Break_Enabled_Box.Enabled And Break_Enabled_Box.Checked
         ' This throws if the parent form is not a Miscellaneous. It also runs when Break_Enabled
         ' is set from code and the tick changes.
         CType(Me.ParentForm, Miscellaneous).Break_Update_Visible()
