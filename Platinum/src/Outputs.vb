@@ -27,6 +27,7 @@ Public Class Outputs
                 FunctionSuccess = FunctionSuccess And Refresh_Output_Configuration(OutputControls(Inc))
             Catch ex As Exception
                 ' An exception is shown and the loop moves on to the next output.
+                FunctionSuccess = False
                 MessageBox.Show(ex.ToString)
             End Try
         Next Inc
