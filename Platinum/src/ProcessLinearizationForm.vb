@@ -84,6 +84,7 @@ Public Class ProcessLinearizationForm
     End Sub
 
     Private Sub btnCapture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCapture.Click
+        If cbPoint.SelectedIndex < 0 Then Return
         'capture input
         Dim input As Single = DeviceProxy.ControllerInstance.ReadFloatValue(528, 0)
         'assign input value to cell
@@ -92,6 +93,15 @@ Public Class ProcessLinearizationForm
     End Sub
 
     Private Sub btnSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSet.Click
+        Try
+            For i As Integer = 0 To plNum - 1
+                Convert.ToDecimal(LPDefs(i).Input)
+                Convert.ToDecimal(LPDefs(i).Reading)
+            Next
+        Catch ex As FormatException
+            lbTip.Text = "Invalid value; data points not saved."
+            Return
+        End Try
 
         For i As Integer = 0 To plNum - 1
             'save LPDefs to controller
@@ -107,11 +117,11 @@ Public Class ProcessLinearizationForm
     End Sub
 
     Private Sub tbInput_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbInput.Leave
-        DirectCast(cbPoint.SelectedItem, LPDef).Input = Me.tbInput.Text
+        If cbPoint.SelectedItem IsNot Nothing Then DirectCast(cbPoint.SelectedItem, LPDef).Input = Me.tbInput.Text
     End Sub
 
     Private Sub tbReading_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbReading.Leave
-        DirectCast(cbPoint.SelectedItem, LPDef).Reading = Me.tbReading.Text
+        If cbPoint.SelectedItem IsNot Nothing Then DirectCast(cbPoint.SelectedItem, LPDef).Reading = Me.tbReading.Text
     End Sub
 
     Private Sub rbtnManual_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnManual.CheckedChanged
