@@ -118,16 +118,15 @@ Public Class SegmentControl
 
                 hours += CDbl(arr(0))
             Else
-                ' More than three parts shows the message and then still sets the time to zero,
-                ' since no Exit Sub follows.
+                ' More than three parts shows the message and leaves the time as it was.
                 MsgBox("Invalid time format (MM:HH:SS) - " & temp)
-
+                Exit Sub
             End If
+            Ramp_TimeValue = seconds + 60 * minutes + 3600 * hours
         Catch ex As Exception
             MsgBox("Invalid time format (MM:HH:SS) - " & temp)
             Exit Sub
         End Try
-        Ramp_TimeValue = seconds + 60 * minutes + 3600 * hours
     End Sub
     Private Sub Parse_Soak_Time()
         ' sudden change in value, parse text
@@ -164,13 +163,13 @@ Public Class SegmentControl
                 hours += CDbl(arr(0))
             Else
                 MsgBox("Invalid time format (MM:HH:SS) - " & temp)
-
+                Exit Sub
             End If
+            Soak_TimeValue = seconds + 60 * minutes + 3600 * hours
         Catch ex As Exception
             MsgBox("Invalid time format (MM:HH:SS) - " & temp)
             Exit Sub
         End Try
-        Soak_TimeValue = seconds + 60 * minutes + 3600 * hours
     End Sub
 
 

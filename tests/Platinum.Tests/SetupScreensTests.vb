@@ -205,6 +205,11 @@ Public Class SetupScreensTests
         segment.Setpoint.Focus()
         Settle()
         Assert.Equal("Invalid time format (MM:HH:SS) - abc", Modal.Messages.Single())
+        segment.Ramp_Time_Display.Focus()
+        segment.Ramp_Time_Display.Text = "1:2:3:4"
+        segment.Setpoint.Focus()
+        Settle()
+        Assert.Equal("00:05:30", segment.Ramp_Time_Display.Text)
 
         Dev.WriteIntValue(576, 6US)          ' running: the screen asks before it idles the device
         screen.ProfileSelect.Value = 8D
