@@ -126,6 +126,7 @@ Public Class SmartOutput_Interface
             DisplayError(I2C_ERRORS.DONE)
 
         Catch ew As Exception
+            TransStatus.Text = "ERROR" + " - " + ew.Message
         Finally
             IsRefreshing = False
         End Try
