@@ -172,13 +172,13 @@ Public Class System_Password
                     MsgBox("The input value is not in Hex format. Please see example and try again.")
                     Return
                 End Try
-                If (DeviceProxy.ControllerInstance.WriteLongValue(512, value)) Then
+                If Not (DeviceProxy.ControllerInstance.WriteLongValue(512, value)) Then
                     Calculated_Password_Label.Text = "Device Write Protected, Device ID Rejected"
                 Else
                     Calculated_Password_Label.Text = "Device ID Accepted, Device Write Protected"
                     ' lock device 
                     Update_Locked_Status(True)
-                    Dim intValue As Int32 = CInt(DeviceProxy.ControllerInstance.ReadLongValue(512, 0))
+                    Dim intValue As Int32 = ConvertUtil.UInt32ToInt32(DeviceProxy.ControllerInstance.ReadLongValue(512, 0))
                     Form1.Device_ID_Display.Text = intValue.ToString("X8")
                 End If
             End If

@@ -216,13 +216,23 @@ Public Class DeviceScreensTests
             Global.Platinum.My.MySettings.Default.Default_Password = ""
 
             Assert.Equal({"Device Unlocked", "Device Write Protected", "Locked", "False",
-                          "Device Unlocked", "EDCBA987", "FFFFFFFF", "Device Write Protected, Device ID Rejected"}, seen)
+                          "Device Unlocked", "EDCBA987", "FFFFFFFF", "Device ID Accepted, Device Write Protected"}, seen)
             Assert.Equal({"Password saved.", "WARNING - Device ID values are used for Product Tracking" & vbNewLine & "Do you wish to continue?",
                           "The input value is not in Hex format. Please see example and try again.",
                           "WARNING - Device ID values are used for Product Tracking" & vbNewLine & "Do you wish to continue?"}, msgs.Messages)
             Assert.Equal({&H1234US, &H5678US}, Regs(512, 2))
-            Assert.True(main.Production_Menu.Enabled AndAlso main.Set_Config_Enable)
-            Assert.Equal("Unlocked", main.Lock_State_Display.Text)
+            Assert.False(main.Production_Menu.Enabled OrElse main.Set_Config_Enable)
+            Assert.Equal("Locked", main.Lock_State_Display.Text)
+
+            ' An ID with the top bit set is shown as it was written
+            hand.On("System_Password", Sub(form)
+                                            Dim p = DirectCast(form, Platinum.System_Password)
+                                            p.Device_Password_Box.Text = "89ABCDEF"
+                                            p.Update_DeviceID_Button.PerformClick()
+                                            p.OK_Button.PerformClick()
+                                        End Sub)
+            main.Password_Menu.PerformClick()
+            Assert.Equal("89ABCDEF", main.Device_ID_Display.Text)
         End Using
     End Sub
 
