@@ -64,19 +64,23 @@ Public Class TCalForm
     End Sub
 
     Private Sub btnSetLow_Click(sender As System.Object, e As System.EventArgs) Handles btnSetLow.Click
-        ' CSng throws on empty or non-numeric text and nothing here catches it, so entries must be
-        ' numbers before Set is clicked.
+        ' Entries that are empty or not numbers are not written to the device.
         If Not rbtnNode.Checked Then
+            Dim lowValue As Single
             If rbtn1P.Checked Then
-                DeviceProxy.ControllerInstance.WriteFloatValue(CommandID.Cmd_TCAL_VS_1, CSng(tbRLow.Text))
-                DeviceProxy.ControllerInstance.WriteFloatValue(CommandID.Cmd_TCAL_VS_1, CSng(tbRLow.Text))
+                If Single.TryParse(tbRLow.Text, lowValue) Then
+                    DeviceProxy.ControllerInstance.WriteFloatValue(CommandID.Cmd_TCAL_VS_1, lowValue)
+                    DeviceProxy.ControllerInstance.WriteFloatValue(CommandID.Cmd_TCAL_VS_1, lowValue)
+                End If
             ElseIf rbtn2P.Checked Then
 
-                DeviceProxy.ControllerInstance.WriteFloatValue(CommandID.Cmd_TCAL_VS_2P_Low, CSng(tbRLow.Text))
+                If Single.TryParse(tbRLow.Text, lowValue) Then
+                    DeviceProxy.ControllerInstance.WriteFloatValue(CommandID.Cmd_TCAL_VS_2P_Low, lowValue)
+                End If
 
             ElseIf rbtnIceP.Checked Then
                 ' Ice point sends a fixed 1 instead of parsing tbRLow, which holds the words "Ice
-                ' Point" in this mode and would fail CSng.
+                ' Point" in this mode and is not a number.
                 DeviceProxy.ControllerInstance.WriteIntValue(CommandID.Cmd_TCAL_VS_IcePt, 1)
             End If
         End If
@@ -89,7 +93,10 @@ Public Class TCalForm
         ' Only 2 point uses a high reference.
         If Not rbtnNode.Checked AndAlso Not rbtn1P.Checked Then
             If rbtn2P.Checked Then
-                DeviceProxy.ControllerInstance.WriteFloatValue(CommandID.Cmd_TCAL_VS_2P_High, CSng(tbRHigh.Text))
+                Dim highValue As Single
+                If Single.TryParse(tbRHigh.Text, highValue) Then
+                    DeviceProxy.ControllerInstance.WriteFloatValue(CommandID.Cmd_TCAL_VS_2P_High, highValue)
+                End If
             ElseIf rbtnIceP.Checked Then
                 'Nothing
             End If

@@ -285,6 +285,7 @@ Public Class SetupScreensTests
 
         Dim cal = Open(Of Platinum.TCalForm)(Main.TCal_Menu)
         cal.rbtn2P.Checked = True
+        Click(cal.btnSetLow)                 ' the emptied box is not a value: nothing is written
         cal.tbRLow.Text = "10"
         Click(cal.btnSetLow)
         Assert.Equal(2US, Dev.ReadIntValue(Platinum.CommandID.Cmd_TCAL_Type))
