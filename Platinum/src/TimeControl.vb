@@ -13,7 +13,7 @@ Public Class TimeControl
         End Get
         Set(ByVal value As Integer)      'Save seconds
             'On INIT set value to -1 to prevent reset
-            If TimeValue >= 0 Then
+            If value >= 0 Then
                 ' Rounds to the nearest second, halves to even: 1500 ms gives 2, 2500 ms also
                 ' gives 2.
                 TimeValue = CInt(value / 1000.0)
@@ -78,30 +78,31 @@ Public Class TimeControl
             Select Case TimeLength
                 Case 1  'Only seconds
                     Seconds = CInt(CDbl(TimeSegments(0)) Mod 60.0)
-                    Minutes = CInt(CLng(TimeSegments(0)) \ 60)
+                    Minutes = CInt((CLng(TimeSegments(0)) \ 60) Mod 60)
                     Hours = CInt(CLng(TimeSegments(0)) \ 3600)
                 Case 2  'Minutes and seconds
                     Seconds = CInt(CDbl(TimeSegments(1)) Mod 60.0)
-                    Minutes = CInt(CLng(TimeSegments(1)) \ 60)
+                    Minutes = CInt((CLng(TimeSegments(1)) \ 60) Mod 60)
                     Hours = CInt(CLng(TimeSegments(1)) \ 3600)
                     Minutes += CDbl(TimeSegments(0)) Mod 60.0
                     Hours += CLng(TimeSegments(0)) \ 60
                 Case 3  'Hours, minutes and seconds
                     Seconds = CInt(CDbl(TimeSegments(2)) Mod 60.0)
-                    Minutes = CInt(CLng(TimeSegments(2)) \ 60)
+                    Minutes = CInt((CLng(TimeSegments(2)) \ 60) Mod 60)
                     Hours = CInt(CLng(TimeSegments(2)) \ 3600)
                     Minutes += CDbl(TimeSegments(1)) Mod 60.0
                     Hours += CLng(TimeSegments(1)) \ 60
                     Hours += CDbl(TimeSegments(0))
                 Case Else
                     MsgBox("Invalid time format (MM:HH:SS) - " + TimeString)
+                    Exit Sub
             End Select
+            TimeValue = Seconds + (60 * Minutes) + (3600 * Hours)
         Catch ex As Exception
             ' Empty or non-numeric text keeps the previous value, and the typed text stays shown.
             MsgBox("Invalid time format (MM:HH:SS) - " + TimeString)
             Exit Sub
         End Try
-        TimeValue = Seconds + (60 * Minutes) + (3600 * Hours)
         DisplayTime()
     End Sub
 
