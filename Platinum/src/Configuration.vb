@@ -826,6 +826,7 @@ Public Class Configuration
             Option_Value(0) = 0
             Reg_Address(0) = PlatinumRegisters.A4_CONFIG
             Output_Select(1) = 20
+            Option_Value(1) = 64
             Reg_Address(1) = PlatinumRegisters.A5_CONFIG
             Output_Select(2) = 22
             Option_Value(2) = 32

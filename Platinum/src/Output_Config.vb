@@ -231,6 +231,7 @@ Public Class Output_Config
                 regs(0) = PlatinumRegisters.A4_CONFIG
 
                 modules(1) = CType(20, OutputModules)
+                types(1) = OutputTypes.IDC
                 regs(1) = PlatinumRegisters.A5_CONFIG
 
                 modules(2) = CType(22, OutputModules)
