@@ -784,7 +784,7 @@ Public Class Configuration
         Dim return_code As Integer
         Dim runProgram As Boolean = True
         Dim i As Int16
-        Dim cbItem As UInt32
+        Dim cbItem As Integer
         ReDim Output_Select(2)
         ReDim Option_Value(2)
         ReDim Reg_Address(2)

@@ -171,7 +171,7 @@ Public Class Output_Config
     End Sub
 
     Private Sub btnProgramSecondaryOutput_Click(sender As Object, e As EventArgs) Handles btnProgramSecondaryOutput.Click
-        Dim NewHWSetting As UInt32
+        Dim NewHWSetting As Integer
         Dim success As Boolean = True
         ' VB arrays declared with (2) have indexes 0 to 2, so they hold three entries for the
         ' three result registers 1120, 1152 and 1184.
@@ -183,7 +183,7 @@ Public Class Output_Config
 
         ' Indexes 1 to 7 each pick a set of three modules and types. Any other index, including 0
         ' or -1 with nothing selected, falls to Case Else.
-        NewHWSetting = CUInt(cbIsolatedOutputs.SelectedIndex)
+        NewHWSetting = cbIsolatedOutputs.SelectedIndex
 
         Select Case NewHWSetting
             Case 1
