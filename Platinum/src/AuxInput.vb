@@ -63,6 +63,8 @@ Public Class AuxInput
             Select_Auxilliary_Type(CInt(Auxiliary_View_Select.Value))
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Return False
         End Try
 
         ' This must follow the reads. The event chain above makes Update_Button visible, and
