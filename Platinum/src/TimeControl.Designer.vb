@@ -36,6 +36,8 @@ Partial Class TimeControl
         'Time_Adjust
         '
         Me.Time_Adjust.Location = New System.Drawing.Point(62, 3)
+        Me.Time_Adjust.Maximum = 1000000
+        Me.Time_Adjust.Minimum = -1000000
         Me.Time_Adjust.Name = "Time_Adjust"
         Me.Time_Adjust.Size = New System.Drawing.Size(16, 22)
         Me.Time_Adjust.TabIndex = 1
