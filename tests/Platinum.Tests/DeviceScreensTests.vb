@@ -114,6 +114,18 @@ Public Class DeviceScreensTests
             Assert.Equal({&H2040US, &HFUS, 0US, &H2522US}, usb.Server.Bank.Read(4096, 4))
             Assert.True(c.Meter_Box.Checked AndAlso c.DC_Power.Checked AndAlso c.Newport_Brand.Checked)
 
+            ' The isolated outputs as on Output Configuration: no option selected, then 076
+            c.cbIsolatedOutputs.SelectedIndex = -1
+            c.cbIsolatedOutputs.SelectedIndex = -1
+            Assert.Equal(-1, c.cbIsolatedOutputs.SelectedIndex)
+            c.btnProgramSecondaryOutput.PerformClick()
+            Assert.Equal(19US, usb.Server.Bank.Get(4128))
+            usb.Server.Bank.Set(1120, 0)
+            usb.Server.Bank.Set(1152, 64)
+            c.cbIsolatedOutputs.SelectedValue = "076"
+            c.btnProgramSecondaryOutput.PerformClick()
+            Assert.Equal(22US, usb.Server.Bank.Get(4128))
+
             c.Lock_Device_Button.PerformClick()
             Assert.Equal({&HFFFFUS, &HFFFFUS}, usb.Server.Bank.Read(512, 2))
             Assert.Equal("Locked", main.Lock_State_Display.Text)
@@ -160,6 +172,19 @@ Public Class DeviceScreensTests
         o.btnProgramSecondaryOutput.PerformClick()
         Assert.Equal(22UI, device.ReadLongValue(4128))
         Assert.False(o.btnProgramSecondaryOutput.Visible)
+        ' With no option selected (the bound list keeps -1 on the second set, as when the box is
+        ' cleared), Program takes the null modules, and the first (A4) already fails
+        o.cbIsolatedOutputs.SelectedIndex = -1
+        o.cbIsolatedOutputs.SelectedIndex = -1
+        Assert.Equal(-1, o.cbIsolatedOutputs.SelectedIndex)
+        o.btnProgramSecondaryOutput.PerformClick()
+        Assert.Equal(19UI, device.ReadLongValue(4128))
+        ' 076 expects the DC pulse module (64) in A5
+        device.WriteIntValue(1120, 0)
+        device.WriteIntValue(1152, 64)
+        o.cbIsolatedOutputs.SelectedValue = "076"
+        o.btnProgramSecondaryOutput.PerformClick()
+        Assert.Equal(22UI, device.ReadLongValue(4128))
     End Sub
 
     <Fact>

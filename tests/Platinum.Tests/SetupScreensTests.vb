@@ -275,6 +275,10 @@ Public Class SetupScreensTests
         Assert.True(aux.Auxiliary_4_20.Checked)
         Assert.Equal(150D, aux.Scale_Reading_2.Value)
         Assert.Equal(3.5D, aux.Scale_Input_1.Value)
+        ' A device value the boxes cannot hold stops Refresh with a message
+        Dev.WriteFloatValue(&H3D8, 20000.0F)
+        Click(aux.Refresh_Button)
+        Assert.Single(Modal.Messages)
         aux.Close()
 
         Dim tare = Open(Of Platinum.TareSettingForm)(Main.Tare_Menu)
